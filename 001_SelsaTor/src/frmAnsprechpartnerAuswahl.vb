@@ -1,0 +1,39 @@
+Imports System.Data.SqlClient
+Imports BelneLin.MyMethods
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Friend Class frmAnsprechpartnerAuswahl
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    ''' <summary>
+    ''' Disposing this container also disposes every component that was added to it.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' Declared without an initializer, so it is Nothing until code assigns a list. Calling a
+    ''' member on it before then throws a NullReferenceException.
+    ''' </summary>
+    Private drChosen As List(Of DataRow)
+
+    ' Layout wird nur noch manuell gespeichert
+    Private DoSaveLayout As Boolean
+
+    ''' <summary>
+    ''' Integer and Boolean fields start at 0 and False. A dialog used without setting them runs
+    ''' with pUserID 0 and pMultiSelect False.
+    ''' </summary>
+    Private pUserID As Integer
+    Private pMultiSelect As Boolean
+
+    Private ParameterFilterString As String
+    Private dtAdressen As DataTable ' DataTable, Hilfstable für Ansprechpartnertable mit entsprechender Shortprimarykey
+    Private dtNoAccessAdresses As DataTable 'Datatable mit allen geladenen Adressen bei denen man keine zugriffsberechrigung hat
+    Private dtüberschrift As DataTable 'sämtliche Spaltenüberschriften 
+
+    ''' <summary>
+    ''' DateTime is a value structure, so before its first assignment this holds DateTime.MinValue,
+    ''' never Nothing. Any elapsed-time check against it then yields a very large span.
+    ''' </summary>
+    Private timSuchZeit As DateTime
+End Class

@@ -1,0 +1,111 @@
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Friend Class OnCallAirControlTranslation
+
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend Sub New()
+        End Sub
+
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("UPS4.OnCallAirControlTranslation", GetType(OnCallAirControlTranslation).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend Shared ReadOnly Property chkOnCallAirEnabled_Text() As String
+            Get
+                Return ResourceManager.GetString("chkOnCallAirEnabled_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property grPickUpDate_Text() As String
+            Get
+                Return ResourceManager.GetString("grPickUpDate_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property grPickUpLocation_Text() As String
+            Get
+                Return ResourceManager.GetString("grPickUpLocation_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblContactName_Text() As String
+            Get
+                Return ResourceManager.GetString("lblContactName_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblFloor_Text() As String
+            Get
+                Return ResourceManager.GetString("lblFloor_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblLocation_Text() As String
+            Get
+                Return ResourceManager.GetString("lblLocation_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblPhoneNumber_Text() As String
+            Get
+                Return ResourceManager.GetString("lblPhoneNumber_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblPickUpDate_Text() As String
+            Get
+                Return ResourceManager.GetString("lblPickUpDate_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblPickUpFrom_Text() As String
+            Get
+                Return ResourceManager.GetString("lblPickUpFrom_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblPickUpTo_Text() As String
+            Get
+                Return ResourceManager.GetString("lblPickUpTo_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblRoom_Text() As String
+            Get
+                Return ResourceManager.GetString("lblRoom_Text", resourceCulture)
+            End Get
+        End Property
+    End Class
+End Namespace
