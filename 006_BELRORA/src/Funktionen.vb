@@ -40,7 +40,7 @@ Public Class Funktionen
         Try
             Daten = Kommandozeile.Split("/")
             For Inx = 0 To Daten.Length - 1
-                If Daten(Inx).ToUpper.Trim.StartsWith(Parameter.ToUpper) Then
+                If Daten(Inx).ToUpper.Trim.StartsWith(Parameter.ToUpper & "=") Then
                     Ermittelt = Daten(Inx).Remove(0, Daten(Inx).IndexOf("=") + 1).Trim
                     Exit For
                 End If

@@ -22,7 +22,7 @@ Public Class Kennwort
         Try
             If Kennwort.StartsWith("§") Then
                 For Inx = 0 To Kennwort.Length - 1
-                    If Kennwort.Substring(Inx, 1) <> "§" Then
+                    If Inx > 0 Then
                         Asc = Strings.Asc(Kennwort.Substring(Inx, 1))
 
                         If Asc < 128 Then

@@ -1,0 +1,20 @@
+using System.Diagnostics;
+using Microsoft.VisualBasic.CompilerServices;
+
+namespace EvdeLix.My
+{
+	[global::System.CodeDom.Compiler.GeneratedCode("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0")]
+	[global::System.ComponentModel.EditorBrowsable(global::System.ComponentModel.EditorBrowsableState.Advanced)]
+	internal sealed partial class MySettings : global::System.Configuration.ApplicationSettingsBase
+	{
+		private static MySettings defaultInstance = (MySettings)global::System.Configuration.ApplicationSettingsBase.Synchronized(new MySettings());
+
+		public static MySettings Default
+		{
+			get
+			{
+				return defaultInstance;
+			}
+		}
+	}
+}

@@ -1,0 +1,52 @@
+Imports System.IO
+Imports Xunit
+
+' Fenster-Tests teilen sich die eine Nachrichtenschleife: nacheinander ausführen
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Hilfen der Tests: modale Dialoge aus dem Test heraus bedienen, gedruckte Seiten finden.
+''' </summary>
+Public Module Helfer
+
+    ''' <summary>
+    ''' Führt die Aktion auf dem ersten sichtbaren Formular des Typs T aus, sobald es erscheint.
+    ''' Der Zeitgeber läuft in der Nachrichtenschleife des modalen Dialogs.
+    ''' </summary>
+    Public Sub BeiDialog(Of T As Form)(aktion As Action(Of T), Optional wartezeit As Integer = 300)
+        Dim tm As New Timer With {.Interval = wartezeit}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms
+                                    If TypeOf f Is T AndAlso f.Visible Then
+                                        tm.Stop()
+                                        tm.Dispose()
+                                        aktion(DirectCast(f, T))
+                                        Exit Sub
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>Ordner, in den der PDF-Drucker (CUPS-PDF) druckt.</summary>
+    Public ReadOnly Property PdfOrdner As String
+        Get
+            Return Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        End Get
+    End Property
+
+    ''' <summary>Wartet, bis nach dem Zeitpunkt eine neue PDF-Datei im Druckordner liegt.</summary>
+    Public Function NeuesPdf(seit As Date, Optional sekunden As Integer = 60) As String
+        Dim ende As Date = Now.AddSeconds(sekunden)
+        Do While Now < ende
+            If Directory.Exists(PdfOrdner) Then
+                For Each f As String In Directory.GetFiles(PdfOrdner, "*.pdf")
+                    If File.GetLastWriteTime(f) >= seit AndAlso New FileInfo(f).Length > 0 Then Return f
+                Next
+            End If
+            Threading.Thread.Sleep(500)
+        Loop
+        Return Nothing
+    End Function
+
+End Module
