@@ -49,4 +49,23 @@ Public Module Helfer
         Return Nothing
     End Function
 
+    Private datenbankGestartet As Boolean
+
+    ''' <summary>
+    ''' Startet den Datenbank-Stand-in (MariaDB, stubs/SQLAnywhere/datenbank-starten.sh) einmal je Lauf;
+    ''' die .config der Tests verbindet "Default" damit.
+    ''' </summary>
+    Public Sub DatenbankStarten()
+        If datenbankGestartet Then Exit Sub
+        Dim ordner As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until File.Exists(Path.Combine(ordner.FullName, "stubs/SQLAnywhere/datenbank-starten.sh"))
+            ordner = ordner.Parent
+        Loop
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", "stubs/SQLAnywhere/datenbank-starten.sh") With {.WorkingDirectory = ordner.FullName, .UseShellExecute = False})
+            p.WaitForExit()
+            If p.ExitCode <> 0 Then Throw New InvalidOperationException("Die Datenbank startet nicht.")
+        End Using
+        datenbankGestartet = True
+    End Sub
+
 End Module

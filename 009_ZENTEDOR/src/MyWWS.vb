@@ -126,9 +126,11 @@ Public Class MyWWS
         End Enum
 
         Private Shared dt As DataTable = Nothing
+        Private Shared dtUserID As Int32
         Private Shared Function Laden(ByVal UserID As Int32) As Boolean
             Try
-                If dt Is Nothing Then
+                If dt Is Nothing OrElse dtUserID <> UserID Then
+                    dtUserID = UserID
                     If Database.DBSRead(dt, MyText.FastStringBuilder( _
                                         "SELECT Mitarbeiter.Adressenstamm AS Adressenstamm, ", _
                                         "Mitarbeiter.Artikelstamm AS Artikelstamm, ", _
@@ -146,6 +148,7 @@ Public Class MyWWS
                         If dt IsNot Nothing AndAlso dt.Rows.Count = 1 Then
                             Return True
                         Else
+                            dt = Nothing
                             Return False
                         End If
                     Else

@@ -49,7 +49,7 @@ Public Class MyZeitmessung
       Set(Value As String)
          LapTime.Ende.Zeit = Now
          LapTime.Ende.Beschreibung = Value
-         If LapTime.Ende.Zeit = Nothing AndAlso LapTime.Start.Zeit = Nothing Then
+         If LapTime.Ende.Zeit = Nothing OrElse LapTime.Start.Zeit = Nothing Then
             'nix messen
             LapTime.Dauer = Nothing
          Else

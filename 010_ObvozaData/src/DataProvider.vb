@@ -304,11 +304,6 @@ Public Class DataProvider
 		Return AddParameter(command, type, name, -1, Nothing)
 	End Function
 	<System.Diagnostics.DebuggerStepThrough()> _
-	Public Function AddParameter(ByVal command As DbCommand, ByVal type As DbType, ByVal name As String, ByVal size As Integer) As DbParameter
-		If IsNothing(command) Then Throw New ArgumentNullException("command")
-		Return AddParameter(command, type, name, size, Nothing)
-	End Function
-	<System.Diagnostics.DebuggerStepThrough()> _
 	Public Function AddParameter(ByVal command As DbCommand, ByVal type As DbType, ByVal name As String, ByVal value As Object) As DbParameter
 		If IsNothing(command) Then Throw New ArgumentNullException("command")
 		Return AddParameter(command, type, name, -1, value)

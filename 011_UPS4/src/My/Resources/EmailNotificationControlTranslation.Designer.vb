@@ -1,0 +1,69 @@
+Namespace My.Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Friend Class EmailNotificationControlTranslation
+
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend Sub New()
+        End Sub
+
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("UPS4.EmailNotificationControlTranslation", GetType(EmailNotificationControlTranslation).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend Shared ReadOnly Property chkNotificationActive_Text() As String
+            Get
+                Return ResourceManager.GetString("chkNotificationActive_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblAddress_Text() As String
+            Get
+                Return ResourceManager.GetString("lblAddress_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblNotificationReason_Text() As String
+            Get
+                Return ResourceManager.GetString("lblNotificationReason_Text", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblSubjectType_Text() As String
+            Get
+                Return ResourceManager.GetString("lblSubjectType_Text", resourceCulture)
+            End Get
+        End Property
+    End Class
+End Namespace
