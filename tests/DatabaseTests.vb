@@ -4,6 +4,9 @@ Imports System.Data.OleDb
 Imports Universal4.Database
 Imports Xunit
 Imports ZENTEDOR
+Imports Obvoza.Data
+Imports Obvoza.Data.iAnywhere
+Imports Obvoza.Data.SQLServer
 
 ''' <summary>
 ''' Datenbank-Jobs auf dem SQL-Anywhere-Stand-in (MariaDB, stubs/SQLAnywhere): die .config der Tests
@@ -86,6 +89,111 @@ Public Class DatabaseTests
         Assert.Equal("Name", text)
         Assert.Equal("Tipp", tipp)
         Assert.False(MyWWS.Sprachen.Laden(text, tipp, "Englisch", "UPS4", "frmMain", "lblName", 2))
+    End Sub
+
+    ''' <summary>Eine Zeile für den AsyncLoader: liest Id und Name aus dem Leser.</summary>
+    Public Class Benutzerzeile
+        Implements IAsyncLoader
+        Public Id As Integer, Name As String
+        Public Sub Init(dr As DbDataReader) Implements IAsyncLoader.Init
+            Id = dr.GetInt32(0)
+            Name = dr.GetString(1)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub DataProvider_aus_der_Konfiguration_schreibt_und_liest()
+        Vorbereiten("DELETE FROM [Mitarbeiter]")
+        Dim con As DataProvider = DataProvider.GetFromConfiguration("Default")
+        Assert.Equal(DataProvider.ConnectionType.Sybase, con.DatabaseType)
+        Dim cmd As DbCommand = con.GetCommand("INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort]) VALUES (@Id, @Name, @Kennwort)")
+        con.AddParameter(cmd, DbType.Int32, "@Id", 7)
+        con.AddParameter(cmd, DbType.String, "@Name", 50, "Jörg Weiß")
+        con.AddParameter(cmd, DbType.String, "@Kennwort", 50, "geheim")
+        Assert.Equal(1, con.ExecCmd(cmd))
+
+        cmd = con.GetCommand("SELECT [Id], [Name] FROM [MItarbeiter] WHERE [Id] = @Id AND [Kennwort] = @Kennwort")
+        con.AddParameter(cmd, DbType.Int32, "@Id", 7)
+        con.AddParameter(cmd, DbType.String, "@Kennwort", 50, "geheim")
+        Dim dt As DataTable = con.ReadData(cmd)
+        Assert.Equal("Jörg Weiß", dt.Rows(0)("Name"))
+        Assert.Equal(1L, con.ExecScalar(con.GetCommand("SELECT COUNT(*) FROM [Mitarbeiter]")))
+        Using New DataManager(con)
+            Using rdr As DbDataReader = con.ExecReader(con.GetCommand("SELECT [Name] FROM [Mitarbeiter]"))
+                Assert.True(rdr.Read)
+                Assert.Equal("Jörg Weiß", rdr.GetString(0))
+            End Using
+        End Using
+        Assert.Contains(con.GetSchema("Tables", New String() {Nothing, "wws", Nothing, Nothing}).Rows.Cast(Of DataRow), Function(r) CStr(r("TABLE_NAME")) = "ups_benutzer")
+        Assert.Null(DataProvider.GetFromConfiguration("GibtEsNicht"))
+        Assert.ThrowsAny(Of Exception)(Function() DataProvider.GetFromConfiguration("FalschesKennwort"))
+    End Sub
+
+    <Fact>
+    Public Sub Verschachtelte_Transaktionen_wirken_erst_aussen()
+        Vorbereiten("DELETE FROM [Mitarbeiter]")
+        Dim con As DataProvider = DataProvider.GetFromConfiguration("Default")
+        Dim anzahl As Func(Of Object) = Function() con.ExecScalar(con.GetCommand("SELECT COUNT(*) FROM [Mitarbeiter]"))
+        Using dm As New DataManager(con)
+            dm.BeginTrans(IsolationLevel.ReadCommitted)
+            con.BeginTransaction(IsolationLevel.ReadCommitted)
+            con.ExecCmd(con.GetCommand("INSERT INTO [Mitarbeiter] ([ID]) VALUES (1)"))
+            con.RollbackTransaction()
+            Assert.Equal(1L, anzahl())
+            dm.CommitTrans()
+        End Using
+        Assert.Equal(1L, anzahl())
+
+        Using dm As New DataManager(con)
+            dm.BeginTrans(IsolationLevel.ReadCommitted)
+            con.BeginTransaction(IsolationLevel.ReadCommitted)
+            con.ExecCmd(con.GetCommand("INSERT INTO [Mitarbeiter] ([ID]) VALUES (2)"))
+            con.CommitTransaction()
+        End Using
+        Assert.Equal(1L, anzahl())
+    End Sub
+
+    <Fact>
+    Public Sub Clone_und_AsyncLoader_lesen_auf_eigener_Verbindung()
+        Vorbereiten("DELETE FROM [Mitarbeiter]", "INSERT INTO [Mitarbeiter] ([ID], [Name]) VALUES (3, 'Anna'), (4, 'Bernd')")
+        Dim con As DataProvider = DataProvider.GetFromConfiguration("Default")
+        Dim kopie As DataProvider = CType(con.Clone, DataProvider)
+        Assert.Equal(DataProvider.ConnectionType.Sybase, kopie.DatabaseType)
+        Dim zeilen As List(Of Benutzerzeile) = Nothing
+        Dim ergebnis As IAsyncResult = New AsyncLoader(Of Benutzerzeile)().Start(kopie, kopie.GetCommand("SELECT [ID], [Name] FROM [Mitarbeiter] ORDER BY [Name]"),
+                                                                                  Sub(sender, daten) zeilen = daten)
+        Assert.True(ergebnis.AsyncWaitHandle.WaitOne(10000))
+        Assert.Equal({"Anna", "Bernd"}, zeilen.Select(Function(z) z.Name))
+        Assert.Equal(4, zeilen(1).Id)
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionSettings_speichert_und_lädt_SQL_Anywhere_und_SQL_Server()
+        Using einstellungen As New ConnectionSettings
+            einstellungen.LoadSettings("Default")
+            Dim sa As iAnywhereConnectionInfo = CType(einstellungen.ConnectionInfo, iAnywhereConnectionInfo)
+            Assert.Equal("WWS", sa.ServerName)
+            sa.UserName = "versand"
+            einstellungen.SaveSettings("Rundreise")
+        End Using
+        Using einstellungen As New ConnectionSettings
+            einstellungen.LoadSettings("Rundreise")
+            Dim sa As iAnywhereConnectionInfo = CType(einstellungen.ConnectionInfo, iAnywhereConnectionInfo)
+            Assert.Equal({"WWS", "versand", "ups4"}, {sa.ServerName, sa.UserName, sa.Password})
+        End Using
+
+        Using einstellungen As New ConnectionSettings
+            einstellungen.LoadSettings("SqlServer")
+            Dim sql As SqlServerConnectionInfo = CType(einstellungen.ConnectionInfo, SqlServerConnectionInfo)
+            Assert.Equal({"wwsserver", "wws", "sa"}, {sql.ServerName, sql.DatabaseName, sql.UserName})
+            sql.DatabaseName = "archiv"
+            einstellungen.SaveSettings("Rundreise")
+        End Using
+        Using einstellungen As New ConnectionSettings
+            einstellungen.LoadSettings("Rundreise")
+            Dim sql As SqlServerConnectionInfo = CType(einstellungen.ConnectionInfo, SqlServerConnectionInfo)
+            Assert.Equal({"wwsserver", "archiv", "sa", "geheim"}, {sql.ServerName, sql.DatabaseName, sql.UserName, sql.Password})
+        End Using
     End Sub
 
 End Class

@@ -269,7 +269,7 @@ Public Class DBFields
 					Select1 &= " WHERE " & WhereCondition
 				End If
 			End If
-			ExecuteSelect.d(SelectTBL, Select1, True)
+			ExecuteSelect.ExecuteSelect(SelectTBL, Select1, True)
 			If SelectTBL.Rows.Count > 0 Then
 				MaxID = NINI(SelectTBL.Rows(0).Item("MaxID"))
 				Return MaxID + 1

@@ -72,7 +72,7 @@ Public Class DBTable
                                 SQL_Fields &= "int "
 
                             Case DBTableField.FieldType.sLong
-                                SQL_Fields &= "long "
+                                SQL_Fields &= "int "
 
                             Case DBTableField.FieldType.sBigInt
                                 SQL_Fields &= "bigint "
@@ -178,7 +178,7 @@ Public Class DBTable
                 Else
                     If IfExistsAddFields = True Then
                         SQL_Check = "SELECT TOP 1 * FROM " & pName
-                        ExecuteSelect.ExecuteSelect(dt, SQL_Check, True)
+                        ExecuteSelect.ExecuteSelect(dbc, dt, SQL_Check, True)
                         If IsNothing(dt) = False Then
                             ' All missing columns go into one ALTER TABLE ADD statement, separated
                             ' by commas.
@@ -208,7 +208,7 @@ Public Class DBTable
                                             SQL_Fields &= "int "
 
                                         Case DBTableField.FieldType.sLong
-                                            SQL_Fields &= "long "
+                                            SQL_Fields &= "int "
 
                                         Case DBTableField.FieldType.sBigInt
                                             SQL_Fields &= "bigint "

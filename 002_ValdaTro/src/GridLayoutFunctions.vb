@@ -59,7 +59,7 @@ Friend Class GridLayoutFunctions
                     If s(j).Length > 4 Then
                         ' Strips the folder, then the extension, e.g.
                         ' "...\Layout\Orders\Standard.lay" becomes "Standard".
-                        s(j) = s(j).Substring(s(j).LastIndexOf("\") + 1)
+                        s(j) = Path.GetFileName(s(j))
                         s(j) = s(j).Substring(0, s(j).LastIndexOf("."))
                         ' Files whose names start with "!" stay on disk and loadable by name but
                         ' are never listed.

@@ -4,7 +4,7 @@ Imports Universal4.FileIO
 Public Class ExecuteSelect
     Shared cn As System.Data.SqlClient.SqlConnection
     Shared AccCn As System.Data.OleDb.OleDbConnection
-    Public Shared Function Read2DT(ByRef dt As DataTable, ByRef sqlstr As String, Optional ByVal AutoCloseConnection As Boolean = True) As Boolean
+    Public Shared Function ExecuteSelect(ByRef dt As DataTable, ByRef sqlstr As String, Optional ByVal AutoCloseConnection As Boolean = True) As Boolean
         Try
             Dim DBParam As DBConnectionParameterData = DBConnectionParameter(0)
             Select Case DBParam.Type
@@ -49,7 +49,7 @@ Public Class ExecuteSelect
             WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
         End Try
     End Function
-    Public Shared Function Read2DT(ByRef IDBConn As IDbConnection, ByRef dt As DataTable, ByRef sqlstr As String, Optional ByVal AutoCloseConnection As Boolean = True) As Boolean
+    Public Shared Function ExecuteSelect(ByRef IDBConn As IDbConnection, ByRef dt As DataTable, ByRef sqlstr As String, Optional ByVal AutoCloseConnection As Boolean = True) As Boolean
         Try
             Dim DBParam As DBConnectionParameterData = DBConnectionParameter(0)
             Select Case DBParam.Type
@@ -98,7 +98,7 @@ Public Class ExecuteSelect
         Try
             Dim dt As New DataTable
             Dim sql As String = "SELECT MAX(" & IDField & ") AS MaxID FROM " & TableName
-            Read2DT(dt, sql, True)
+            ExecuteSelect(dt, sql, True)
             If dt.Rows.Count < 1 Then Return 1
             If Not IsDBNull(dt.Rows(0)("MaxID")) Then
                 Return CInt(dt.Rows(0)("MaxID")) + 1
@@ -212,7 +212,7 @@ Public Class Insert
                 Next
                 sql = sql.Substring(0, sql.Length - 2)
                 sql &= ")"
-                Execute.ExecuteSQL(sql, RetErrStr, 0, True)
+                Execute.Execute(sql, RetErrStr, 0, True)
                 tmpint = tmpint + 1
             Next
             SqlAffectedRows = tmpint
@@ -250,7 +250,7 @@ Public Class Insert
             Next
             sql = sql.Substring(0, sql.Length - 2)
             sql &= ")"
-            Execute.ExecuteSQL(sql, RetErrStr, 0, True)
+            Execute.Execute(sql, RetErrStr, 0, True)
             SqlAffectedRows = tmpint
         Catch ex As Exception
             RetErrStr &= ex.ToString

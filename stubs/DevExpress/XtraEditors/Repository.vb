@@ -2,6 +2,7 @@
 ' erhältlich): die Einstellungen ("Properties") der Editoren und die Zellen-Editoren der Grids.
 ' Was das Verhalten eines Editors bestimmt, meldet eine Änderung dem Editor, der es übernimmt;
 ' Erscheinungsbild und Knöpfe werden nur gespeichert.
+Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -161,8 +162,11 @@ Namespace Global.DevExpress.XtraEditors.Repository
         Public Property SmallImages As Object
     End Class
 
+    ''' <summary>
+    ''' Einstellungen der LookUpEdit; ihre Zeilen kommen aus DataSource, nicht aus Items.
+    ''' </summary>
     Public Class RepositoryItemLookUpEdit
-        Inherits RepositoryItemButtonEdit
+        Inherits RepositoryItemComboBox
 
         Private _dataSource As Object
         Private _displayMember As String = ""
