@@ -70,8 +70,8 @@ Friend Class UserLoginFrom
             Dim myList As New ArrayList
             Dim dt As DataTable = Nothing
             DBSParameterAdd(myList, DirectCast(lstMitarbeiter.SelectedItem, ImageListBoxItem).ImageIndex, "ID", OleDbType.Integer, 0, False)
-            DBSParameterAdd(myList, txtKennwort.Text, "Kennwort", OleDbType.VarChar, 50, False)
-            DBSParameterAdd(myList, BELRORA.Kennwort.Verschlüsseln(txtKennwort.Text), "Kennwort", OleDbType.VarChar, 50, False)
+            DBSParameterAdd(myList, txtKennwort.Text, "Kennwort1", OleDbType.VarChar, 50, False)
+            DBSParameterAdd(myList, BELRORA.Kennwort.Verschlüsseln(txtKennwort.Text), "Kennwort2", OleDbType.VarChar, 50, False)
             If DBRead(pDB, dt, "SELECT [ID] FROM [Mitarbeiter] WHERE [ID] = ? AND ([Kennwort] = ? OR [Kennwort] = ?)", myList) AndAlso dt.Rows.Count > 0 Then
                 Me.DialogResult = DialogResult.OK
             Else

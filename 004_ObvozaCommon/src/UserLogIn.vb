@@ -199,7 +199,7 @@ Public Class UserLogIn
             Dim mbox As New Boxes4.ExtMessageBox
             Dim localizeResources As New System.Resources.ResourceManager("Obvoza.Common.UserLogInTranslation", Me.GetType.Assembly)
             mbox.ShowMe(localizeResources.GetString("Error1_Text"), Me.Text, Boxes4.ExtMessageBox.Buttons.OK, _
-                        Me.Text, Boxes4.ExtMessageBox.IconTypes.Error, Boxes4.ExtMessageBox.ButtonNames.OK, _
+                        Me.Text, Boxes4.ExtMessageBox.IconTypes.Fehler, Boxes4.ExtMessageBox.ButtonNames.OK, _
                         System.Drawing.ContentAlignment.MiddleCenter)
             Me.txtPassword.Focus()
             Me.txtPassword.SelectAll()

@@ -383,7 +383,7 @@ Public Class Lizenz
             Dim dtOutput As New DataTable
             dtOutput.Columns.Add("Code")
             Dim row As DataRow = Nothing
-            Dim Code() As String = FileIO.FileRead(TempFile, 0, FileIO.TextEncodings.Windows_Western_CodePage_1252, True).Split(CChar(Environment.NewLine))
+            Dim Code() As String = FileIO.FileRead(TempFile, 0, FileIO.TextEncodings.Windows_Western_CodePage_1252, True).Split(CChar(vbNewLine))
             If Code.Length <= 0 Then
                 XtraMessageBox.Show("Es befinden sich keine gültigen Lizenzcodes in der Lizenzdatei", "Ungültige Lizenzen", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return LizResult.ModulWurdeNichtLizenziert

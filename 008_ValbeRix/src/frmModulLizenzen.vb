@@ -1,7 +1,7 @@
 Imports System.Data
 Imports DevExpress.Data.Summary
 Imports Universal4
-Imports Lizenz.LizenzFunctions
+Imports ValbeRix.Lizenz.LizenzFunctions
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports EvdeLix.Crypto
@@ -12,7 +12,6 @@ Imports EvdeLix.Crypto
 Friend Class frmModulLizenzen
 
     Private ProgrammID As Integer = -1
-    Private SecKey As String = "<SECRET_KEY>"
 
 
     ''' <summary>

@@ -509,7 +509,7 @@ Friend Class frmWWSLizenzierung
             End If
 
             'Textdatei für Bestellmaske
-            Dim sw As New StreamWriter(Pfad & "FIRMA.LIC", False, System.Text.Encoding.Default)
+            Dim sw As New StreamWriter(Pfad & "Firma.lic", False, System.Text.Encoding.Default)
             sw.WriteLine(txtKundenname.Text)
             sw.WriteLine(txtKundennummer.Text)
             sw.Close()

@@ -9,11 +9,21 @@ Imports DevExpress.XtraTreeList.Nodes
 
 Namespace Global.DevExpress.XtraTreeList
 
+    ''' <summary>
+    ''' Zeigt die Knoten als Zeilen einer Liste mit den sichtbaren Spalten, jede Ebene eingerückt
+    ''' unter ihrem Elternknoten; alle Knoten sind aufgeklappt.
+    ''' </summary>
     Public Class TreeList
         Inherits Control
         Implements ISupportInitialize
 
         Private _dataSource As Object
+        Private ReadOnly _liste As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .HideSelection = False}
+
+        Public Sub New()
+            Controls.Add(_liste)
+            AddHandler _liste.MouseDown, Sub(s, e) OnMouseDown(e)
+        End Sub
 
         Public ReadOnly Property Columns As New TreeListColumnCollection
         Public ReadOnly Property OptionsBehavior As New TreeListOptionsBehavior
@@ -22,37 +32,87 @@ Namespace Global.DevExpress.XtraTreeList
         Public Property KeyFieldName As String = "ID"
 
         ''' <summary>
-        ''' Feld mit dem Schlüssel des Elternknotens; ein Knoten ohne Elternteil hat 0.
+        ''' Feld mit dem Schlüssel des Elternknotens; ein Knoten, dessen Elternschlüssel keine Zeile
+        ''' hat (z. B. 0), steht oben.
         ''' </summary>
         Public Property ParentFieldName As String = "ParentID"
         Public Property ImageIndexFieldName As String = ""
         Public Property SelectImageList As Object
 
+        ''' <summary>
+        ''' Eine DataTable oder Nothing (leer).
+        ''' </summary>
         Public Property DataSource As Object
             Get
                 Return _dataSource
             End Get
             Set(ByVal value As Object)
                 _dataSource = value
+                Aufbauen()
             End Set
         End Property
 
         ''' <summary>
         ''' Die gewählten Knoten.
         ''' </summary>
-        Public ReadOnly Property Selection As New TreeListMultiSelection
+        Public ReadOnly Property Selection As TreeListMultiSelection
+            Get
+                Dim s As New TreeListMultiSelection
+                For Each i As ListViewItem In _liste.SelectedItems
+                    s.Add(DirectCast(i.Tag, TreeListNode))
+                Next
+                Return s
+            End Get
+        End Property
 
+        ''' <summary>
+        ''' Die Knoten sind immer aufgeklappt.
+        ''' </summary>
         Public Sub ExpandAll()
         End Sub
 
+        ''' <summary>
+        ''' Der Knoten unter einem Punkt (Koordinaten der Baumliste).
+        ''' </summary>
         Public Function CalcHitInfo(ByVal pt As Point) As TreeListHitInfo
-            Return New TreeListHitInfo
+            Dim i As ListViewItem = _liste.GetItemAt(pt.X, pt.Y)
+            Return New TreeListHitInfo With {.Node = If(i Is Nothing, Nothing, DirectCast(i.Tag, TreeListNode))}
         End Function
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        Private Sub Aufbauen()
+            Dim spalten As List(Of TreeListColumn) = Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList
+            Dim dt As DataTable = TryCast(_dataSource, DataTable)
+            _liste.BeginUpdate()
+            _liste.Items.Clear()
+            _liste.Columns.Clear()
+            _liste.MultiSelect = OptionsSelection.MultiSelect
+            For Each c As TreeListColumn In spalten
+                _liste.Columns.Add(c.Caption, c.Width)
+            Next
+            If dt IsNot Nothing AndAlso spalten.Count > 0 AndAlso dt.Columns.Contains(KeyFieldName) AndAlso dt.Columns.Contains(ParentFieldName) Then
+                Dim zeilen As List(Of DataRow) = dt.Rows.Cast(Of DataRow).ToList
+                Dim schlüssel As New HashSet(Of Object)(zeilen.Select(Function(r) r(KeyFieldName)))
+                Dim kinder As ILookup(Of Object, DataRow) = zeilen.ToLookup(Function(r) r(ParentFieldName))
+                For Each r As DataRow In zeilen.Where(Function(z) Not schlüssel.Contains(z(ParentFieldName)))
+                    Hinzufügen(r, 0, kinder, spalten)
+                Next
+            End If
+            _liste.EndUpdate()
+        End Sub
+
+        Private Sub Hinzufügen(ByVal r As DataRow, ByVal ebene As Integer, ByVal kinder As ILookup(Of Object, DataRow), ByVal spalten As List(Of TreeListColumn))
+            Dim texte() As String = spalten.Select(Function(c) If(r.Table.Columns.Contains(c.FieldName), Convert.ToString(r(c.FieldName)), "")).ToArray
+            texte(0) = New String(" "c, 4 * ebene) & texte(0)
+            _liste.Items.Add(New ListViewItem(texte) With {.Tag = New TreeListNode(r)})
+            For Each k As DataRow In kinder(r(KeyFieldName))
+                Hinzufügen(k, ebene + 1, kinder, spalten)
+            Next
         End Sub
     End Class
 
