@@ -318,7 +318,7 @@ Partial Friend Class frmAnsprechpartnerAuswahl
             ' closing.
             Try
                 If (DoSaveLayout = True) Then
-                    BAULayout.SaveLayoutInDB(pUserID, "Auswahl.dll", Me.Name, GC_Ansprechpartner, "", False)
+                    SELDARIOLayout.SaveLayoutInDB(pUserID, "Auswahl.dll", Me.Name, GC_Ansprechpartner, "", False)
                 End If
             Catch ex As Exception
 

@@ -36,4 +36,22 @@ Partial Friend Class frmAnsprechpartnerAuswahl
     ''' never Nothing. Any elapsed-time check against it then yields a very large span.
     ''' </summary>
     Private timSuchZeit As DateTime
+
+    ''' <summary>
+    ''' Ansprechpartner auswählen: die gewählten Zeilen kommen in die Liste des Aufrufers (dr).
+    ''' </summary>
+    Public Sub New(ByVal sUserID As Integer, ByVal Multiselect As Boolean, ByRef dr As List(Of DataRow), ByVal Kundennummer As String)
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+        pUserID = sUserID
+        pMultiSelect = Multiselect
+        drChosen = dr
+
+        LoadData(Kundennummer)
+        LoadLayout()
+        GV_Ansprechpartner.OptionsSelection.MultiSelect = pMultiSelect
+
+    End Sub
 End Class

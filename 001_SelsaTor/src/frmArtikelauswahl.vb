@@ -91,4 +91,21 @@ Partial Friend Class frmArtikelauswahl
     ''' assigned is therefore very large, not close to zero.
     ''' </summary>
     Dim timSuchZeit As Date
+
+    ''' <summary>
+    ''' Artikel auswählen: die gewählten Zeilen kommen in die Liste des Aufrufers (dr).
+    ''' </summary>
+    Public Sub New(ByVal sUserID As Int32, ByVal Multiselect As Boolean, ByRef dr As List(Of System.Data.DataRow))
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+        pUserID = sUserID
+        pMultiselect = Multiselect
+        drChosen = dr
+
+        InitAndCreateFilterString()
+        LoadData()
+
+    End Sub
 End Class

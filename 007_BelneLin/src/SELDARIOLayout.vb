@@ -295,6 +295,57 @@ Public Class SELDARIOLayout
 
   End Function
 
+  ''' <summary>
+  '''   Saves the layouts of a GridControl (and its Gridviews) for a given user-ID and programm and
+  '''   formular name in the database: one row per view, the layout stream written as "|byte|byte|…",
+  '''   as LoadLayoutIntoGrid reads it. A layout stored before under the same name is replaced.
+  ''' </summary>
+  ''' <param name="LayoutName">Layout Name; an empty name saves under the reserved name 'LastUsedView'</param>
+  ''' <param name="SetLastLayout">True also records this layout as the last one used (SetLastLayoutID)</param>
+  ''' <returns>True on success, False on an error</returns>
+  Public Shared Function SaveLayoutInDB(UserID As Integer,
+                                        ProgrammName As String,
+                                        FormularName As String,
+                                        ByRef GridControl As GridControl,
+                                        LayoutName As String,
+                                        SetLastLayout As Boolean) As Boolean
+
+    Try
+
+      If LayoutName.Length = 0 Then LayoutName = "LastUsedView"
+
+      If DeleteLayoutFromDB(UserID, ProgrammName, FormularName, GridControl.Name, LayoutName) = False Then Return False
+
+      For j = 0 To GridControl.Views.Count - 1
+        Dim Layout_Stream As New MemoryStream
+        GridControl.Views(j).SaveLayoutToStream(Layout_Stream)
+        Dim Layout_Data As New Text.StringBuilder()
+        For Each Layout_Byte As Byte In Layout_Stream.ToArray()
+          Layout_Data.Append("|" & Layout_Byte)
+        Next
+
+        Dim DBSAddValues As New ArrayList()
+        Database.DBSParameterAdd(DBSAddValues, UserID, "[UserID]", OleDb.OleDbType.Integer, 0, False)
+        Database.DBSParameterAdd(DBSAddValues, ProgrammName, "[ProgrammName]", OleDb.OleDbType.VarChar, 255, False)
+        Database.DBSParameterAdd(DBSAddValues, FormularName, "[FormularName]", OleDb.OleDbType.VarChar, 255, False)
+        Database.DBSParameterAdd(DBSAddValues, GridControl.Name, "[GridControlName]", OleDb.OleDbType.VarChar, 255, False)
+        Database.DBSParameterAdd(DBSAddValues, GridControl.Views(j).Name, "[GridViewName]", OleDb.OleDbType.VarChar, 255, False)
+        Database.DBSParameterAdd(DBSAddValues, LayoutName, "[LayoutName]", OleDb.OleDbType.VarChar, 255, False)
+        Database.DBSParameterAdd(DBSAddValues, Layout_Data.ToString(), "[Layout]", OleDb.OleDbType.LongVarChar, 0, False)
+        If Database.DBSInsert("[GridLayouts]", DBSAddValues, False, False) = False Then Return False
+      Next
+
+      If SetLastLayout Then SetLastLayoutID(UserID, ProgrammName, FormularName, GridControl, LayoutName)
+
+      Return True
+
+    Catch ex As Exception
+      Universal4.FileIO.WriteErrorLog(ex, Nothing, True, "ERROR.LOG", False)
+      Return False
+    End Try
+
+  End Function
+
   Public Shared Function LoadLayoutListFromDB(ByRef GridControl As GridControl,
                                               UserID As Integer,
                                               ProgrammName As String,

@@ -1,4 +1,4 @@
-Public Class cLadezeit
+Partial Public Class cLadezeit
     Dim pLadebeginn As Date
     Dim pLadeende As Date
     Dim pLadedauer As TimeSpan

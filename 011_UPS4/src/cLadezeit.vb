@@ -4,7 +4,7 @@ Imports Universal4.FileIO
 ''' Records load times only in admin mode. Durations are in seconds and are shown in a message box
 ''' each time a split is taken.
 ''' </summary>
-Public Class cLadezeit
+Partial Public Class cLadezeit
     Private cStart As New List(Of Long)
     Private cEnde As New List(Of Long)
     Private cDauer As New List(Of Double)

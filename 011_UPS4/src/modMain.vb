@@ -602,7 +602,11 @@ Module modMain
         _testIt = False
 #End If
 
-        con = DataProvider.GetFromConfiguration("Default")
+        Try
+            con = DataProvider.GetFromConfiguration("Default")
+        Catch ex As Exception
+            Call Universal4.FileIO.WriteErrorLog(ex)
+        End Try
         If con Is Nothing Then
             With New frmDBsetup
                 .WindowState = FormWindowState.Normal
@@ -622,7 +626,8 @@ Module modMain
                 If neueConParameter.Length = 4 Then Call Universal4.Database.DBSConnect(neueConParameter(1).Replace("Data Source=", ""))
             Case DataProvider.ConnectionType.Sybase
                 Programm.Datenbank = "Sybase"
-            Case DataProvider.ConnectionType.SQL_Client
+                Universal4.Database.DB = CType(con.Clone, DataProvider).GetCommand.Connection
+            Case DataProvider.ConnectionType.SqlServer
                 Programm.Datenbank = "SQL Server"
                 Dim conParameter() As String = Split(con.cnString, ";")
                 If conParameter.Length = 4 Then Call Universal4.Database.DBSConnect(conParameter(0).Replace("Data Source=", "").Trim, conParameter(1).Replace("Initial Catalog=", "").Trim, conParameter(2).Replace("User Id=", "").Trim, conParameter(3).Replace("Password=", "").Trim)
@@ -645,15 +650,15 @@ Module modMain
         End If
 
         ' ## Lizenzcheck ##
-        Select Case Lizenz.User_Anmelden(Benutzer.ID, Lizenz.ProgrammType.SELDARIO_Versand)
-            Case Lizenz.ErgebnisAnmeldung.KeineListNrUndDEMO
-                If Lizenz.User_Anmelden(Benutzer.ID, Lizenz.ProgrammType.SELDARIO_Versand) = Lizenz.ErgebnisAnmeldung.OK_Listnr_aufgenommen_KeineListNrUndDEMO Then
+        Select Case Lizenz.User_Anmelden(Benutzer.ID, Lizenz.ProgrammType.UPSModul)
+            Case Lizenz.ErgebnisAnmeldung.NochEinmalVersuchen
+                If Lizenz.User_Anmelden(Benutzer.ID, Lizenz.ProgrammType.UPSModul) = Lizenz.ErgebnisAnmeldung.Erfolgreich Then
                     ' Lizenz wurde automatisch hinzugefügt
                 Else
                     ' keine Lizenz vorhanden => beenden
                     End
                 End If
-            Case Lizenz.ErgebnisAnmeldung.UserNichtvorhanden
+            Case Lizenz.ErgebnisAnmeldung.Abbruch
 
                 End
         End Select

@@ -201,7 +201,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         ''' <summary>
         ''' Die Zeile zur Zeilennummer (DataRowView oder Listeneintrag), Nothing wenn ungültig.
         ''' </summary>
-        Friend Function Zeile(ByVal rowHandle As Integer) As Object
+        Private Function Zeile(ByVal rowHandle As Integer) As Object
             If rowHandle < 0 OrElse rowHandle >= RowCount Then Return Nothing
             Return _zeilen(rowHandle)
         End Function
@@ -270,8 +270,8 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
                 End If
             End If
             _fokus = If(RowCount > 0, 0, KeineZeile)
-            For i As Integer = 0 To RowCount - 1
-                If alt IsNot Nothing AndAlso Datensatz(i) Is alt Then _fokus = i
+            For i As Integer = 0 To If(alt Is Nothing, -1, RowCount - 1)
+                If Datensatz(i) Is alt Then _fokus = i
             Next
             If IstHauptansicht Then GridControl.ZeilenAnzeigen()
         End Sub
