@@ -68,4 +68,15 @@ Public Module Helfer
         datenbankGestartet = True
     End Sub
 
+    ''' <summary>
+    ''' Startet den Datenbank-Stand-in und gibt eine neue, geschlossene Verbindung dazu ("Default" der .config).
+    ''' </summary>
+    Public Function StandInVerbindung() As IDbConnection
+        DatenbankStarten()
+        Dim cs As Configuration.ConnectionStringSettings = Configuration.ConfigurationManager.ConnectionStrings("Default")
+        Dim c As IDbConnection = Common.DbProviderFactories.GetFactory(cs.ProviderName).CreateConnection
+        c.ConnectionString = cs.ConnectionString
+        Return c
+    End Function
+
 End Module

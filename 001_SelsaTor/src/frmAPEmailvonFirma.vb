@@ -18,7 +18,7 @@ Public Class frmAPEmailvonFirma
     Dim dt As New DataTable
     ' Doubling single quotes keeps a quote in the number inside the SQL literal.
     Dim SQL As String = "select Name,Vorname,Abteilung,EMail from ansprechpartner where Kundennummer = '" & _
-                         Replace(KDNummer, "'", "''") & "' AND (EMAIL <> '' OR EMAIL <> ' ')"
+                         Replace(KDNummer, "'", "''") & "' AND (EMAIL <> '' AND EMAIL <> ' ')"
     ExecuteSelect(dt, SQL, True)
     GC_AP.DataSource = dt
 

@@ -92,7 +92,8 @@ Public Class frmAdresssuche
                         End If
                     End If
                 Next
-                SQLLIMIT &= ")"
+                ' Ohne Lieferantenbereich bleibt die Liste uneingeschränkt.
+                If SQLLIMIT.Length >= 7 Then SQLLIMIT &= ")" Else SQLLIMIT = ""
             End If
 
         Catch ex As Exception

@@ -28,7 +28,7 @@ Partial Friend Class frmAnsprechpartnerAuswahl
                 Case Database.EnumConnectionType.MSSQL
                     ' On SQL Server the comma join lists only addresses that have a contact
                     ' person.
-                    sql = "SELECT Ansprechpartner.ID, Ansprechpartner.Name, Ansprechpartner.Abteilung, Ansprechpartner.Anrede, Ansprechpartner.Vorname, Adressenstamm.* FROM Adressenstamm, Ansprechpartner WHERE (NOT Adressenstamm.Geloescht = 1 OR Adressenstamm.Geloescht IS NULL) AND Adressenstamm.Kunden_Nr = Ansprechpartner.Kundennummer"
+                    sql = "SELECT Ansprechpartner.*, Adressenstamm.* FROM Adressenstamm, Ansprechpartner WHERE (NOT Adressenstamm.Geloescht = 1 OR Adressenstamm.Geloescht IS NULL) AND Adressenstamm.Kunden_Nr = Ansprechpartner.Kundennummer"
                 Case Database.EnumConnectionType.MSAccess
                     ' On Access the LEFT OUTER JOIN also lists addresses without contacts, and
                     ' returns all columns of both tables.

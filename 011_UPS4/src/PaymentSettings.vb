@@ -125,7 +125,7 @@ Public Class PaymentSettings
             Select Case PaymentType
                 Case _TransportationPaymentContainer.TransportationPaymentOptions.Prepaid
                     .PrepaidBillingInformation.PrePaidBillingOption = Me.PrepaidSettings.PrepaidType
-                    If Me.PrepaidSettings.PrepaidType = _PPrePaidContainer.PrePaidBillingOptions.CreditCard Then
+                    If Me.PrepaidSettings.PrepaidType = _PPrePaidContainer.PrePaidBillingOptions.CREDIT_CARD Then
                         ' This re-links the card before copying. The values then come from this
                         ' section's CreditCardSettings even if the PaymentType setter replaced
                         ' PrepaidSettings with one holding its own empty card.
@@ -157,7 +157,7 @@ Public Class PaymentSettings
             Select Case PaymentType
                 Case _TransportationPaymentContainer.TransportationPaymentOptions.Prepaid
                     Me.PrepaidSettings.PrepaidType = .PrepaidBillingInformation.PrePaidBillingOption
-                    If Me.PrepaidSettings.PrepaidType = _PPrePaidContainer.PrePaidBillingOptions.CreditCard Then
+                    If Me.PrepaidSettings.PrepaidType = _PPrePaidContainer.PrePaidBillingOptions.CREDIT_CARD Then
                         ' The card values go into this section's CreditCardSettings.
                         ' FillTransaction links that card to PrepaidSettings again before it reads
                         ' from it.
