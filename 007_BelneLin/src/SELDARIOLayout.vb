@@ -552,7 +552,7 @@ Public Class SELDARIOLayout
   End Function
 
   ''' <summary>
-  ''' Same two-step lookup; the name query runs on the given connection.
+  ''' Same two-step lookup, both reads on the given connection.
   ''' </summary>
   Public Shared Function GetLastLayoutName(ByRef dbc As IDbConnection,
                                            UserID As Integer,
@@ -567,7 +567,7 @@ Public Class SELDARIOLayout
       Dim Daten_Tabelle As New DataTable()
 
       SQLQuery_String = "SELECT LayoutName FROM GridLayouts "
-      SQLQuery_String = SQLQuery_String & "WHERE LayoutID = " & GetLastLayoutID(UserID, ProgrammName, FormularName, GridControlName)
+      SQLQuery_String = SQLQuery_String & "WHERE LayoutID = " & GetLastLayoutID(dbc, UserID, ProgrammName, FormularName, GridControlName)
 
       If Database.DBRead(dbc, Daten_Tabelle, SQLQuery_String, Nothing, False, True, Database.EnumConnectionType.Standard) = True Then
         If Daten_Tabelle IsNot Nothing Then
@@ -601,7 +601,7 @@ Public Class SELDARIOLayout
       Dim SQLQuery_String As String = String.Empty
       Dim Daten_Tabelle As New DataTable()
 
-      Dim Layout_ID = String.Empty
+      Dim Layout_ID = "-1"
 
       SQLQuery_String = "SELECT LayoutID FROM GridLayouts WHERE [UserID] = " & UserID & " "
       SQLQuery_String = SQLQuery_String & "AND [ProgrammName] = '" & SqlText(ProgrammName) & "' "
@@ -691,7 +691,7 @@ Public Class SELDARIOLayout
       Dim SQLQuery_String As String = String.Empty
       Dim Daten_Tabelle As New DataTable()
 
-      Dim Layout_ID = String.Empty
+      Dim Layout_ID = "-1"
 
       SQLQuery_String = "SELECT LayoutID FROM GridLayouts WHERE [UserID] = " & UserID & " "
       SQLQuery_String = SQLQuery_String & "AND [ProgrammName] = '" & SqlText(ProgrammName) & "' "
