@@ -260,3 +260,8 @@ CREATE TABLE IF NOT EXISTS [View_Artikelstamm_EKL_B] (
     [Gegen_Bezeichnung2_VK] text, [Gegen_Bezeichnung3_VK] text, [Gegen_Bezeichnung4_VK] text,
     [Ausschusslager] text
 );
+
+-- Anwendungssperre des angemeldeten Mitarbeiters: ValdaTro (License.ApplicationLock, ApplicationHandler)
+CREATE TABLE IF NOT EXISTS [Anwendungssperre] (
+    [MitarbeiterID] int, [Programm] varchar(100), [Rechner] varchar(100)
+);

@@ -115,21 +115,28 @@ Public Class ValdaTroTests
         conn.ConnectionString = cs.ConnectionString
         Dim Kennwort As New ArrayList
         DBSParameterAdd(Kennwort, BELRORA.Kennwort.Verschlüsseln("geheim"), "Kennwort", OleDbType.VarChar, 50)
-        Assert.True(DBExecute(conn, "DELETE FROM [Firmenstamm]") AndAlso DBExecute(conn, "DELETE FROM [Mitarbeiter]"))
-        Assert.True(DBExecute(conn, "INSERT INTO [Firmenstamm] ([Nummer], [Name]) VALUES ('001', 'Muster GmbH')"))
-        Assert.True(DBExecute(conn, "INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort]) VALUES (1, 'Anna', 'x'), (2, 'Erika Muster', ?)", Kennwort))
+        Try
+            Assert.True(DBExecute(conn, "INSERT INTO [Firmenstamm] ([Nummer], [Name]) VALUES ('702', 'Test Firma 702')"))
+            Assert.True(DBExecute(conn, "INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort]) VALUES (7101, 'Test Anna', 'x'), (7102, 'Test Erika', ?)", Kennwort))
 
-        BeiDialog(Of Form)(Sub(dlg)
-                               dlg.Controls.OfType(Of DevExpress.XtraEditors.ImageListBoxControl).First.SelectedIndex = 1
-                               dlg.Controls.OfType(Of DevExpress.XtraEditors.TextEdit).First.Text = "geheim"
-                               dlg.AcceptButton.PerformClick()
-                           End Sub)
-        Dim Benutzer As UserLogin.StructureUserLogin = UserLogin.Show(conn, False)
-        Assert.Equal(DialogResult.OK, Benutzer.DialogResult)
-        Assert.Equal(2, Benutzer.ID)
-        Assert.Equal("Erika Muster", Benutzer.Name)
-        Assert.Equal("001", Benutzer.FirmID)
-        Assert.Equal("Muster GmbH", Benutzer.Firm)
+            BeiDialog(Of Form)(Sub(dlg)
+                                   Dim Firmen As DevExpress.XtraEditors.ImageComboBoxEdit = dlg.Controls.OfType(Of DevExpress.XtraEditors.ImageComboBoxEdit).First
+                                   Firmen.SelectedIndex = Firmen.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.ImageComboBoxItem).ToList.FindIndex(Function(i) CStr(i.Value) = "702")
+                                   Dim Liste As DevExpress.XtraEditors.ImageListBoxControl = dlg.Controls.OfType(Of DevExpress.XtraEditors.ImageListBoxControl).First
+                                   Liste.SelectedIndex = DirectCast(Liste, ListBox).Items.Cast(Of DevExpress.XtraEditors.Controls.ImageListBoxItem).ToList.FindIndex(Function(i) i.ImageIndex = 7102)
+                                   dlg.Controls.OfType(Of DevExpress.XtraEditors.TextEdit).First.Text = "geheim"
+                                   dlg.AcceptButton.PerformClick()
+                               End Sub)
+            Dim Benutzer As UserLogin.StructureUserLogin = UserLogin.Show(conn, False)
+            Assert.Equal(DialogResult.OK, Benutzer.DialogResult)
+            Assert.Equal(7102, Benutzer.ID)
+            Assert.Equal("Test Erika", Benutzer.Name)
+            Assert.Equal("702", Benutzer.FirmID)
+            Assert.Equal("Test Firma 702", Benutzer.Firm)
+        Finally
+            DBExecute(conn, "DELETE FROM [Firmenstamm] WHERE [Nummer] = '702'")
+            DBExecute(conn, "DELETE FROM [Mitarbeiter] WHERE [ID] IN (7101, 7102)")
+        End Try
     End Sub
 
 End Class
