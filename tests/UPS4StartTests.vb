@@ -21,7 +21,7 @@ Public Class UPS4StartTests
         DatenbankStarten()
         con = DataProvider.GetFromConfiguration("Default")
         Aufräumen()
-        Ausführen("INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort], [EMail]) VALUES (1101, 'AAAA Start', 'geheim', 'start@example.org')")
+        Ausführen("INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort], [EMail]) VALUES (1101, 'ZZZZ Start', 'geheim', 'start@example.org')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -80,12 +80,13 @@ Public Class UPS4StartTests
         End Using
     End Function
 
-    ''' <summary>Wartet auf das Fenster mit dem Titel und tippt dort die Eingabe und die Taste.</summary>
-    Private Shared Sub Eingeben(titel As String, text As String, taste As String)
+    ''' <summary>Wartet auf das Fenster mit dem Titel und drückt dort die Tasten vorher, tippt die Eingabe und drückt die Taste.</summary>
+    Private Shared Sub Eingeben(titel As String, text As String, taste As String, Optional vorher As String = Nothing)
         Dim fenster As String = Xdotool("search --sync --limit 1 --name """ & titel & """")
-        Assert.NotEqual("", fenster)
+        Assert.False(fenster = "", "kein Fenster " & titel)
         Threading.Thread.Sleep(1500)
         Xdotool("windowfocus " & fenster)
+        If vorher IsNot Nothing Then Xdotool("key " & vorher)
         If text <> "" Then Xdotool("type --delay 50 " & text)
         Xdotool("key " & taste)
     End Sub
@@ -109,9 +110,9 @@ Public Class UPS4StartTests
     <Fact>
     Public Sub Nach_der_Anmeldung_weist_die_Lizenzprüfung_mit_frmNoLizenz_ab_und_das_Programm_endet()
         Dim ordner As String = Programmkopie("DataSourceName=WWS; Charset=UTF8;Integrated=No; User Id=ups4; Password=ups4")
-        ' Anmeldedialog: der erste Benutzer der Liste (1101) mit seinem Passwort
+        ' Anmeldedialog: der letzte Benutzer der Liste (1101, "ZZZZ Start") mit seinem Passwort
         Dim programm As Process = Starten(ordner)
-        Eingeben("^Benutzer anmelden$", "geheim", "Return")
+        Eingeben("^Benutzer anmelden$", "geheim", "Return", "shift+Tab End Tab")
         Eingeben("^Keine Lizenz$", "", "Escape")
         Beendet(programm)
 
@@ -126,18 +127,15 @@ Public Class UPS4StartTests
 #End Region
 
 #Region "Dialog Datenbank"
-    ''' <summary>Schließt das erste Meldungsfenster (MessageBox) mit dem Titel und gibt seinen Text zurück.</summary>
+    ''' <summary>Gibt den Text des Meldungsfensters (MessageBox unter Mono) mit dem Titel weiter und schließt es.</summary>
     Private Shared Sub BeiMeldung(titel As String, aktion As Action(Of String))
         Dim tm As New Timer With {.Interval = 300}
         AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms
-                                    If f.Text = titel AndAlso f.GetType.Name = "MessageBoxForm" Then
-                                        tm.Dispose()
-                                        aktion(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                        f.Close()
-                                        Exit Sub
-                                    End If
-                                Next
+                                Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Text = titel AndAlso o.GetType.Name = "MessageBoxForm")
+                                If f Is Nothing Then Exit Sub
+                                tm.Dispose()
+                                aktion(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                f.Close()
                             End Sub
         tm.Start()
     End Sub
@@ -152,13 +150,18 @@ Public Class UPS4StartTests
             Using f As New frmDBsetup With {.Start = True}
                 BeiDialog(Of frmDBsetup)(
                     Sub(d)
-                        Dim info As iAnywhere.iAnywhereConnectionInfo = CType(d.ConnectionSettings1.ConnectionInfo, iAnywhere.iAnywhereConnectionInfo)
-                        info.Password = "falsch"
+                        ' wie der Benutzer: ins Feld tippen, das Feld verlassen, Verbinden
+                        Dim Kennwort As Control = d.Controls.Find("txtPassword", True).First
+                        Dim Tippen = Sub(text As String)
+                                         Kennwort.Focus()
+                                         Kennwort.Text = text
+                                         d.cmdOK.Focus()
+                                         d.cmdOK.PerformClick()
+                                     End Sub
                         BeiMeldung(d.Text, Sub(m) meldung = m)
-                        d.cmdOK.PerformClick()
+                        Tippen("falsch")
                         offen = d.Visible
-                        info.Password = "ups4"
-                        d.cmdOK.PerformClick()
+                        Tippen("ups4")
                     End Sub)
                 Assert.Equal(DialogResult.OK, f.ShowDialog())
             End Using
@@ -176,7 +179,7 @@ Public Class UPS4StartTests
 #Region "Hinter der Lizenzprüfung"
     <Fact>
     Public Sub frmMain_öffnet_mit_seinem_Menü_und_gibt_beim_Schließen_den_Platz_im_Modul_frei()
-        Benutzer = New cBenutzer(BenutzerId, "AAAA Start", "start@example.org", "", "", "")
+        Benutzer = New cBenutzer(BenutzerId, "ZZZZ Start", "start@example.org", "", "", "")
         Universal4.Database.DB = CType(con.Clone, DataProvider).GetCommand.Connection
         Ausführen("INSERT INTO [Module_Mitarbeiter] ([MitarbeiterID], [PID], [Ersatz2]) VALUES (1101, 22, 1)")
         Dim start As Boolean = True

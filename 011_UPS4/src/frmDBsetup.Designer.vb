@@ -26,6 +26,9 @@ Partial Class frmDBsetup
         '
         'ConnectionSettings1
         '
+        Me.ConnectionSettings1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ConnectionSettings1.Location = New System.Drawing.Point(12, 12)
         Me.ConnectionSettings1.Name = "ConnectionSettings1"
         Me.ConnectionSettings1.Size = New System.Drawing.Size(380, 240)
@@ -33,6 +36,7 @@ Partial Class frmDBsetup
         '
         'cmdOK
         '
+        Me.cmdOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdOK.Image = My.Resources.Images24x24.check
         Me.cmdOK.Location = New System.Drawing.Point(178, 262)
         Me.cmdOK.Name = "cmdOK"
@@ -42,6 +46,7 @@ Partial Class frmDBsetup
         '
         'cmdCancel
         '
+        Me.cmdCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmdCancel.Image = My.Resources.Images24x24.delete
         Me.cmdCancel.Location = New System.Drawing.Point(288, 262)

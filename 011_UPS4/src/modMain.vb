@@ -626,7 +626,7 @@ Module modMain
                 If neueConParameter.Length = 4 Then Call Universal4.Database.DBSConnect(neueConParameter(1).Replace("Data Source=", ""))
             Case DataProvider.ConnectionType.Sybase
                 Programm.Datenbank = "Sybase"
-                REM Universal4.Database.DB = CType(con.Clone, DataProvider).GetCommand.Connection
+                Universal4.Database.DB = CType(con.Clone, DataProvider).GetCommand.Connection
             Case DataProvider.ConnectionType.SqlServer
                 Programm.Datenbank = "SQL Server"
                 Dim conParameter() As String = Split(con.cnString, ";")

@@ -57,13 +57,13 @@ Friend Class SqlServerConnector
         ' OnPropertyChanged writes the choice to internalWrapper as soon as the selection changes,
         ' not on leaving the control.
         rgSecurity.DataBindings.Add("EditValue", Me, "internalWrapper", False, DataSourceUpdateMode.OnPropertyChanged)
-        Dim myBinding As Binding = New Binding("Enabled", myInfo, "IntegratedSecurity")
+        Dim myBinding As Binding = New Binding("Enabled", myInfo, "IntegratedSecurity", False, DataSourceUpdateMode.Never)
         AddHandler myBinding.Format, New ConvertEventHandler(AddressOf myBinding_Format)
         txtUserName.DataBindings.Add(myBinding)
         txtUserName.DataBindings.Add("Text", myInfo, "UserName")
 
         ' A Binding belongs to a single control, so the password field needs its own instance.
-        myBinding = New Binding("Enabled", myInfo, "IntegratedSecurity")
+        myBinding = New Binding("Enabled", myInfo, "IntegratedSecurity", False, DataSourceUpdateMode.Never)
         AddHandler myBinding.Format, New ConvertEventHandler(AddressOf myBinding_Format)
         txtPassword.DataBindings.Add(myBinding)
         txtPassword.DataBindings.Add("Text", myInfo, "Password")

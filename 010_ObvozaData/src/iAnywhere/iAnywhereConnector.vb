@@ -73,14 +73,14 @@ Partial Class iAnywhereConnector
         Me.rgSecurity.DataBindings.Add("EditValue", myInfo, "IntegratedSecurity", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged)                                     ' Integrated security
 
         ' Enabled is bound to IntegratedSecurity, but the Format handler replaces the value.
-        Dim myBinding As New Binding("Enabled", myInfo, "IntegratedSecurity")
+        Dim myBinding As New Binding("Enabled", myInfo, "IntegratedSecurity", False, DataSourceUpdateMode.Never)
         AddHandler myBinding.Format, AddressOf myBinding_Format
         Me.txtUserName.DataBindings.Add(myBinding)                                          ' User Id
         Me.txtUserName.DataBindings.Add("Text", myInfo, "UserName")
 
         ' A Binding can belong to one control only, so the password box needs its own instance
         ' with the same handler.
-        myBinding = New Binding("Enabled", myInfo, "IntegratedSecurity")
+        myBinding = New Binding("Enabled", myInfo, "IntegratedSecurity", False, DataSourceUpdateMode.Never)
         AddHandler myBinding.Format, AddressOf myBinding_Format
         Me.txtPassword.DataBindings.Add(myBinding)                                          ' User password
         Me.txtPassword.DataBindings.Add("Text", myInfo, "Password")
