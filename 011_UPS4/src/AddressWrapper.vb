@@ -67,7 +67,7 @@ Public Class ShipperAddressWrapper
         Set(ByVal value As String)
             If _source.StreetAddress_Required <> value Then
                 _source.StreetAddress_Required = value
-                OnPropertyChanged("StreetAddress")
+                OnPropertyChanged("Street")
             End If
         End Set
     End Property
@@ -257,7 +257,7 @@ Public Class ConsigneeAddressWrapper
         Set(ByVal value As String)
             If _source.StreetAddress_Required <> value Then
                 _source.StreetAddress_Required = value
-                OnPropertyChanged("StreetAddress")
+                OnPropertyChanged("Street")
             End If
         End Set
     End Property

@@ -27,7 +27,7 @@ Public Class EmailNotificationControl
         ' Binding Enabled to Checked keeps the reason, address and subject editors disabled while
         ' notification is unchecked, updating as soon as the box toggles.
         Me.cmbNotificationReason.DataBindings.Add("Enabled", Me.chkNotificationActive, "Checked", False, DataSourceUpdateMode.OnPropertyChanged)
-        Me.txtAddress.DataBindings.Add("Enabled", Me.chkNotificationActive, "Checked", False, DataSourceUpdateMode.OnPropertyChanged)
+        Me.txtAddress.DataBindings.Add("Enabled", Me.chkNotificationActive, "Checked", False, DataSourceUpdateMode.Never)
         Me.cmbSubjectType.DataBindings.Add("Enabled", Me.chkNotificationActive, "Checked", False, DataSourceUpdateMode.OnPropertyChanged)
         If OnlyInitzialisation = False Then
             Me.LoadText()

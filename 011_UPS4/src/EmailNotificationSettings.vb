@@ -24,9 +24,9 @@ Public Class EmailNotificationSettings
         Me._notificationEnabled = DataProvider.GetSaveValue(dr.GetValue(0), CByte(0)) = 1
         Me._notificationReason = CType(DataProvider.GetSaveValue(dr.GetValue(1), 6), QVNotificationCodes)
         Me._addressSource = DataProvider.GetSaveValue(dr.GetValue(2), CByte(0))
-        ' Address source 0 uses the address stored in the row; any other value takes
+        ' Address source 1 (user-defined) uses the address stored in the row; 0 (WWS) takes
         ' Benutzer.eMail and ignores the stored column.
-        If Me._addressSource = 0 Then
+        If Me._addressSource = 1 Then
             Me._emailAddress = DataProvider.GetSaveValue(dr.GetValue(3), String.Empty)
         Else
             Me._emailAddress = Benutzer.eMail

@@ -43,6 +43,14 @@ Public Class frmMain
         End With
     End Sub
 
+    Private Sub mnuFileSettingsProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSettingsProgram.Click
+        Call New frmProgrammEinstellungen().ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuFileSettingsUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileSettingsUser.Click
+        Call New frmBenutzerEinstellungen().ShowDialog(Me)
+    End Sub
+
     Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
         Me.Close()
     End Sub

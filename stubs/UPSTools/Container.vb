@@ -55,8 +55,9 @@ Namespace Global.UPSShippingTool
     Public Class _POnCallAirContainer
         Public Property OnCallAirFlag As Boolean
         Public Property PickUpDate_Required As Date
-        Public Property EarliestTimeReady_Required As String
-        Public Property LatestTimeReady_Required As String
+        ' Ohne Vorgabe sind die Uhrzeiten leerer Text (OnCallAirControl.FormatTime liest "", nicht Nothing).
+        Public Property EarliestTimeReady_Required As String = ""
+        Public Property LatestTimeReady_Required As String = ""
         Public Property ContactName_Required As String
         Public Property ContactPhoneNumber_Required As String
         Public Property PickUpSuiteRoom As String
