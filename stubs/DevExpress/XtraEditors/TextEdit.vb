@@ -78,7 +78,8 @@ Namespace Global.DevExpress.XtraEditors
         End Function
 
         Private Sub WertSetzen(ByVal wert As Object, ByVal getippt As Boolean)
-            If Object.Equals(wert, _editValue) Then Return
+            ' Nothing und DBNull sind beide "kein Wert": kein Wechsel, den eine Bindung zurückschreiben müsste
+            If Object.Equals(wert, _editValue) OrElse ((wert Is Nothing OrElse IsDBNull(wert)) AndAlso (_editValue Is Nothing OrElse IsDBNull(_editValue))) Then Return
             Dim e As New ChangingEventArgs(_editValue, wert)
             RaiseEvent EditValueChanging(Me, e)
             If Not e.Cancel Then _editValue = wert
