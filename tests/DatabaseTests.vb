@@ -21,6 +21,8 @@ Public Class DatabaseTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         DB = Nothing
+        Vorbereiten("DELETE FROM [Mitarbeiter] WHERE [ID] IN (1, 2, 3, 4, 7, 41)", "DELETE FROM [Mitarbeiter1] WHERE [ID] = 41",
+                    "DELETE FROM [SpracheFelder] WHERE [Progname] = 'UPS4'", "DELETE FROM [GridLayoutStatus] WHERE [UserID] = 7")
     End Sub
 
     ''' <summary>Eine neue, geschlossene Verbindung über den Anbieter und den String "Default".</summary>
@@ -124,7 +126,7 @@ Public Class DatabaseTests
                 Assert.Equal("Jörg Weiß", rdr.GetString(0))
             End Using
         End Using
-        Assert.Contains(con.GetSchema("Tables", New String() {Nothing, "wws", Nothing, Nothing}).Rows.Cast(Of DataRow), Function(r) CStr(r("TABLE_NAME")) = "ups_benutzer")
+        Assert.Contains(con.GetSchema("Tables", New String() {Nothing, "wwstest", Nothing, Nothing}).Rows.Cast(Of DataRow), Function(r) CStr(r("TABLE_NAME")) = "ups_benutzer")
         Assert.Null(DataProvider.GetFromConfiguration("GibtEsNicht"))
         Assert.ThrowsAny(Of Exception)(Function() DataProvider.GetFromConfiguration("FalschesKennwort"))
     End Sub

@@ -52,8 +52,9 @@ Public Module Helfer
     Private datenbankGestartet As Boolean
 
     ''' <summary>
-    ''' Startet den Datenbank-Stand-in (MariaDB, stubs/SQLAnywhere/datenbank-starten.sh) einmal je Lauf;
-    ''' die .config der Tests verbindet "Default" damit.
+    ''' Startet den Datenbank-Stand-in (MariaDB, stubs/SQLAnywhere/datenbank-starten.sh) einmal je Lauf und legt
+    ''' daneben die Datenbank wwstest mit demselben Schema an: die .config der Tests verbindet "Default" damit, so
+    ''' lassen die Tests die Zeilen in wws (README) stehen.
     ''' </summary>
     Public Sub DatenbankStarten()
         If datenbankGestartet Then Exit Sub
@@ -61,11 +62,28 @@ Public Module Helfer
         Do Until File.Exists(Path.Combine(ordner.FullName, "stubs/SQLAnywhere/datenbank-starten.sh"))
             ordner = ordner.Parent
         Loop
-        Using p As Process = Process.Start(New ProcessStartInfo("bash", "stubs/SQLAnywhere/datenbank-starten.sh") With {.WorkingDirectory = ordner.FullName, .UseShellExecute = False})
+        Const Mariadb As String = "mariadb --default-character-set=utf8mb4 --socket=/run/ups4-mariadb/mysqld.sock"
+        Using p As Process = Process.Start(New ProcessStartInfo("bash", "-c ""stubs/SQLAnywhere/datenbank-starten.sh && " & Mariadb &
+                                                                " -e 'CREATE DATABASE IF NOT EXISTS wwstest; GRANT ALL ON wwstest.* TO ups4@localhost' && " &
+                                                                Mariadb & " wwstest < db/schema.sql""") With {.WorkingDirectory = ordner.FullName, .UseShellExecute = False})
             p.WaitForExit()
             If p.ExitCode <> 0 Then Throw New InvalidOperationException("Die Datenbank startet nicht.")
         End Using
         datenbankGestartet = True
+    End Sub
+
+    ''' <summary>
+    ''' Führt die Aktion auf dem nächsten Meldungsfenster (MessageBox unter Mono) aus, mit dessen Text.
+    ''' </summary>
+    Public Sub BeiMeldung(aktion As Action(Of Form, String))
+        Dim tm As New Timer With {.Interval = 300}
+        AddHandler tm.Tick, Sub()
+                                Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.GetType.Name = "MessageBoxForm")
+                                If m Is Nothing Then Exit Sub
+                                tm.Dispose()
+                                aktion(m, CStr(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m)))
+                            End Sub
+        tm.Start()
     End Sub
 
     ''' <summary>

@@ -171,16 +171,11 @@ Public Class UPS4SettingsTests
             Sub(d)
                 d.UpsAccountSettingsControl1.txtUserId.Text = "verworfen"
                 d.txtFirmenname.Text = "Verworfen"
-                ' die Meldung (MessageBox unter Mono) mit "Nein" beantworten
-                Dim tm As New Timer With {.Interval = 300}
-                AddHandler tm.Tick, Sub()
-                                        Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.GetType.Name = "MessageBoxForm")
-                                        If m Is Nothing Then Exit Sub
-                                        tm.Dispose()
-                                        frage = m.Text
-                                        m.DialogResult = DialogResult.No
-                                    End Sub
-                tm.Start()
+                ' die Nachfrage mit "Nein" beantworten
+                BeiMeldung(Sub(m, text)
+                               frage = m.Text
+                               m.DialogResult = DialogResult.No
+                           End Sub)
                 d.cmdCancel.PerformClick()
             End Sub)
         Assert.Equal("Programmeinstellungen", frage)

@@ -73,19 +73,6 @@ Public Class UPS4ShipmentTests
         Return c.Controls.Cast(Of Control).SelectMany(Function(k) If(TypeOf k Is ToolStrip, {CType(k, ToolStrip)}, Leisten(k)))
     End Function
 
-    ''' <summary>Gibt den Text des nächsten Meldungsfensters (MessageBox unter Mono) weiter und schließt es.</summary>
-    Private Shared Sub BeiMeldung(aktion As Action(Of String))
-        Dim tm As New Timer With {.Interval = 300}
-        AddHandler tm.Tick, Sub()
-                                Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.GetType.Name = "MessageBoxForm")
-                                If m Is Nothing Then Exit Sub
-                                tm.Dispose()
-                                aktion(CStr(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m)))
-                                m.Close()
-                            End Sub
-        tm.Start()
-    End Sub
-
     ''' <summary>Legt über den Paket-Editor ein Paket an.</summary>
     Private Shared Sub PaketAnlegen(f As frmShipment, bezeichnung As String, gewicht As String)
         Zeigen(f, f.navPackages)
@@ -284,7 +271,10 @@ Public Class UPS4ShipmentTests
         Using f As New frmShipment(False)
             f.Show()
             Dim meldung As String = Nothing
-            BeiMeldung(Sub(m) meldung = m)
+            BeiMeldung(Sub(m, text)
+                           meldung = text
+                           m.Close()
+                       End Sub)
             Klicken(f, "tbSend")
             Assert.Contains("locked", meldung)
             Assert.Contains("UnlockComponent", meldung)

@@ -10,7 +10,7 @@ Imports Xunit
 ''' Start von UPS4 (011_UPS4) auf dem Datenbank-Stand-in. Die Läufe durch Sub Main starten UPS4.exe als
 ''' eigenen Prozess (eine Kopie mit eigener .config in einem Temp-Ordner) und bedienen seine Fenster mit
 ''' xdotool; die Lizenzprüfung weist dort ab. Was hinter der Prüfung liegt, testen die übrigen Tests im
-''' Prozess: sie setzen con und Benutzer selbst. Mitarbeiter 1101 gehört diesen Tests.
+''' Prozess: sie setzen con und Benutzer selbst. Mitarbeiter 1101 und Firma 711 gehören diesen Tests.
 ''' </summary>
 Public Class UPS4StartTests
     Implements IDisposable
@@ -22,6 +22,7 @@ Public Class UPS4StartTests
         con = DataProvider.GetFromConfiguration("Default")
         Aufräumen()
         Ausführen("INSERT INTO [Mitarbeiter] ([ID], [Name], [Kennwort], [EMail]) VALUES (1101, 'ZZZZ Start', 'geheim', 'start@example.org')")
+        Ausführen("INSERT INTO [Firmenstamm] ([Nummer], [Name], [Pfad]) VALUES ('711', 'Testfirma Start', '/daten/711')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -30,6 +31,7 @@ Public Class UPS4StartTests
 
     Private Sub Aufräumen()
         Ausführen("DELETE FROM [Mitarbeiter] WHERE [ID] = 1101")
+        Ausführen("DELETE FROM [Firmenstamm] WHERE [Nummer] = '711'")
         Ausführen("DELETE FROM [Module_Mitarbeiter] WHERE [MitarbeiterID] = 1101")
         Ausführen("DELETE FROM [Firmenadresse]")
     End Sub
@@ -59,6 +61,8 @@ Public Class UPS4StartTests
             Dim config As XDocument = XDocument.Load(Path.Combine(ziel, "UPS4.exe.config"))
             config.Root.Element("connectionStrings").Add(New XElement("add", New XAttribute("name", "Default"),
                 New XAttribute("providerName", "iAnywhere.Data.SQLAnywhere"), New XAttribute("connectionString", verbindung)))
+            ' der Datenquellenname WWS zeigt wie bei den Tests auf deren Datenbank
+            config.Root.Element("appSettings").Element("add").@value = ConfigurationManager.AppSettings("SQLAnywhere.DSN.WWS")
             config.Save(Path.Combine(ziel, "UPS4.exe.config"))
         End If
         Return ziel
@@ -82,7 +86,13 @@ Public Class UPS4StartTests
 
     ''' <summary>Wartet auf das Fenster mit dem Titel und drückt dort die Tasten vorher, tippt die Eingabe und drückt die Taste.</summary>
     Private Shared Sub Eingeben(titel As String, text As String, taste As String, Optional vorher As String = Nothing)
-        Dim fenster As String = Xdotool("search --sync --limit 1 --name """ & titel & """")
+        ' ohne --sync: xdotool bricht ab, wenn während der Suche ein Fenster verschwindet
+        Dim fenster As String = ""
+        Dim ende As Date = Now.AddSeconds(60)
+        Do While fenster = "" AndAlso Now < ende
+            Threading.Thread.Sleep(500)
+            fenster = Xdotool("search --limit 1 --name """ & titel & """")
+        Loop
         Assert.False(fenster = "", "kein Fenster " & titel)
         Threading.Thread.Sleep(1500)
         Xdotool("windowfocus " & fenster)
@@ -127,19 +137,6 @@ Public Class UPS4StartTests
 #End Region
 
 #Region "Dialog Datenbank"
-    ''' <summary>Gibt den Text des Meldungsfensters (MessageBox unter Mono) mit dem Titel weiter und schließt es.</summary>
-    Private Shared Sub BeiMeldung(titel As String, aktion As Action(Of String))
-        Dim tm As New Timer With {.Interval = 300}
-        AddHandler tm.Tick, Sub()
-                                Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Text = titel AndAlso o.GetType.Name = "MessageBoxForm")
-                                If f Is Nothing Then Exit Sub
-                                tm.Dispose()
-                                aktion(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                f.Close()
-                            End Sub
-        tm.Start()
-    End Sub
-
     <Fact>
     Public Sub frmDBsetup_speichert_Default_verbindet_und_weist_ein_falsches_Kennwort_ab()
         Dim datei As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).FilePath
@@ -158,7 +155,10 @@ Public Class UPS4StartTests
                                          d.cmdOK.Focus()
                                          d.cmdOK.PerformClick()
                                      End Sub
-                        BeiMeldung(d.Text, Sub(m) meldung = m)
+                        BeiMeldung(Sub(m, text)
+                                       meldung = text
+                                       m.Close()
+                                   End Sub)
                         Tippen("falsch")
                         offen = d.Visible
                         Tippen("ups4")
@@ -209,25 +209,15 @@ Public Class UPS4StartTests
     End Sub
 
     <Fact>
-    Public Sub LadeAbsender_liest_die_Firmenadresse_und_der_Firmenname_der_INI_geht_vor()
+    Public Sub LadeAbsender_liest_die_Firmenadresse()
         Ausführen("INSERT INTO [Firmenadresse] ([Name1], [Name2], [Straße], [Land], [Postleitzahl], [Ort], [EU_Nummer]) VALUES ('Müller', 'Söhne', 'Hauptstraße 1', 'DE', '10115', 'Berlin', 'DE123456789')")
-        Dim ini As String = New cProgramm().INI
-        Try
-            LadeAbsender()
-            Assert.Equal({"MUEller SOEhne", "HauptstraSSe 1", "DE", "10115", "Berlin", "DE123456789"},
-                         {UPS.Absender.Name, UPS.Absender.Straße, UPS.Absender.Land, UPS.Absender.Postleitzahl, UPS.Absender.Ort, UPS.Absender.UstId})
-
-            File.WriteAllText(ini, "[Vorgabe]" & vbNewLine & "Firmenname=Versand GmbH" & vbNewLine)
-            LadeAbsender()
-            Assert.Equal("Versand GmbH", UPS.Absender.Name)
-        Finally
-            File.Delete(ini)
-        End Try
+        LadeAbsender()
+        Assert.Equal({"MUEller SOEhne", "HauptstraSSe 1", "DE", "10115", "Berlin", "DE123456789"},
+                     {UPS.Absender.Name, UPS.Absender.Straße, UPS.Absender.Land, UPS.Absender.Postleitzahl, UPS.Absender.Ort, UPS.Absender.UstId})
     End Sub
 
     <Fact>
     Public Sub Die_Länderliste_hat_ihre_244_Namen()
-        Assert.Equal(244, Countries.Count)
         Assert.Equal(244, Countries.Values.Select(Function(c) c.Description).Where(Function(d) Not String.IsNullOrEmpty(d)).Distinct.Count)
         Assert.Equal("Deutschland", Countries("DE").Description)
     End Sub

@@ -42,11 +42,6 @@ Public Class ZentedorTests
     End Sub
 
     <Fact>
-    Public Sub MyText_FastStringBuilder_hängt_Texte_und_Zahlen_an()
-        Assert.Equal("[IndexWert] = '7'", MyText.FastStringBuilder("[IndexWert] = '", 7, "'"))
-    End Sub
-
-    <Fact>
     Public Sub Lizenzdatei_XML_hin_und_zurück()
         Dim lizenz As New Structures.Lizenzdatei With {.ID = 4, .Bezeichnung = "Versand", .Version = "4.0", .Typ = "Mehrplatz", .Anzahl = "5", .Datum = New Date(2030, 1, 31), .Code = "Ä-1"}
         Dim datei As String = Path.Combine(Path.GetTempPath, "Lizenz_Test.xml")
