@@ -91,7 +91,7 @@ Public Class UPS4StartTests
         Dim ende As Date = Now.AddSeconds(60)
         Do While fenster = "" AndAlso Now < ende
             Threading.Thread.Sleep(500)
-            fenster = Xdotool("search --limit 1 --name """ & titel & """")
+            fenster = Xdotool("search --onlyvisible --limit 1 --name """ & titel & """")
         Loop
         Assert.False(fenster = "", "kein Fenster " & titel)
         Threading.Thread.Sleep(1500)
@@ -129,7 +129,7 @@ Public Class UPS4StartTests
         ' /BID überspringt die Anmeldung
         programm = Starten(ordner, "/BID=" & BenutzerId)
         Eingeben("^Keine Lizenz$", "", "Escape")
-        Assert.Equal("", Xdotool("search --name ""^Benutzer anmelden$"""))
+        Assert.Equal("", Xdotool("search --onlyvisible --name ""^Benutzer anmelden$"""))
         Beendet(programm)
         Assert.Equal(0, Plätze())
         Directory.Delete(ordner, True)
