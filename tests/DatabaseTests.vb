@@ -27,10 +27,7 @@ Public Class DatabaseTests
 
     ''' <summary>Eine neue, geschlossene Verbindung über den Anbieter und den String "Default".</summary>
     Private Shared Function Verbindung() As DbConnection
-        Dim cs As ConnectionStringSettings = ConfigurationManager.ConnectionStrings("Default")
-        Dim c As DbConnection = DbProviderFactories.GetFactory(cs.ProviderName).CreateConnection
-        c.ConnectionString = cs.ConnectionString
-        Return c
+        Return CType(StandInVerbindung(), DbConnection)
     End Function
 
     ''' <summary>Führt die SQL-Befehle nacheinander aus (Tabellen leeren und füllen).</summary>

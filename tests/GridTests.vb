@@ -1,5 +1,3 @@
-Imports System.Configuration
-Imports System.Data.Common
 Imports System.IO
 Imports System.Text
 Imports BelneLin
@@ -17,10 +15,7 @@ Public Class GridTests
 
     <Fact>
     Public Sub SELDARIOLayout_lädt_das_Layout_je_Ansicht_und_übergeht_ein_fremdes()
-        DatenbankStarten()
-        Dim cs As ConnectionStringSettings = ConfigurationManager.ConnectionStrings("Default")
-        Dim dbc As IDbConnection = DbProviderFactories.GetFactory(cs.ProviderName).CreateConnection
-        dbc.ConnectionString = cs.ConnectionString
+        Dim dbc As IDbConnection = StandInVerbindung()
         Dim gc As New GridControl With {.Name = "gcTest"}
         Dim gv As New GridView With {.Name = "gvHaupt"}
         Dim gvFremd As New GridView With {.Name = "gvFremd"}

@@ -1,5 +1,3 @@
-Imports System.Configuration
-Imports System.Data.Common
 Imports System.IO
 Imports Universal4.Database
 Imports ValbeRix
@@ -20,10 +18,7 @@ Public Class ValbeRixTests
     Private Shared ReadOnly Fremd As String = Convert.ToBase64String(New Byte(47) {})
 
     Public Sub New()
-        DatenbankStarten()
-        Dim cs As ConnectionStringSettings = ConfigurationManager.ConnectionStrings("Default")
-        DB = DbProviderFactories.GetFactory(cs.ProviderName).CreateConnection
-        DB.ConnectionString = cs.ConnectionString
+        DB = StandInVerbindung()
         Aufräumen()
     End Sub
 

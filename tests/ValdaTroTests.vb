@@ -1,5 +1,3 @@
-Imports System.Configuration
-Imports System.Data.Common
 Imports System.Data.OleDb
 Imports System.IO
 Imports Universal4.Database
@@ -109,10 +107,7 @@ Public Class ValdaTroTests
 
     <Fact>
     Public Sub Anmeldung_mit_Firma_Mitarbeiter_und_verschlüsseltem_Kennwort()
-        DatenbankStarten()
-        Dim cs As ConnectionStringSettings = ConfigurationManager.ConnectionStrings("Default")
-        Dim conn As IDbConnection = DbProviderFactories.GetFactory(cs.ProviderName).CreateConnection
-        conn.ConnectionString = cs.ConnectionString
+        Dim conn As IDbConnection = StandInVerbindung()
         Dim Kennwort As New ArrayList
         DBSParameterAdd(Kennwort, BELRORA.Kennwort.Verschlüsseln("geheim"), "Kennwort", OleDbType.VarChar, 50)
         Try
