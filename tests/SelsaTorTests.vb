@@ -14,7 +14,7 @@ Public Class SelsaTorTests
     Public Sub New()
         DB = StandInVerbindung()
         Aufräumen()
-        DBSExecute("INSERT INTO Mitarbeiter (ID, Name, Abteilung) VALUES (9101, 'Anna Test', 'Versand'), (9102, 'Bernd Test', 'Einkauf')")
+        DBSExecute("INSERT INTO Mitarbeiter (ID, Name, Abteilung) VALUES (9101, 'Anna Test', 'Versand'), (9102, 'Bernd Test', 'Einkauf'), (9103, 'Clara Test', 'Lager')")
         DBSExecute("INSERT INTO Adressenstamm (Kunden_Nr, Name1, Land1, Land3) VALUES ('K9101', 'Schweiz AG', 'CH', NULL), ('K9102', 'Filiale', 'DE', 'CH'), ('K9103', 'Berlin GmbH', 'DE', NULL)")
         DBSExecute("INSERT INTO Zusatzadressen (Kunden_Nr, Land) VALUES ('K9104', 'CH')")
         DBSExecute("INSERT INTO AdressenLaendereinschraenkung (laenderkennzeichen, Mitarbeiternummer) VALUES ('CH', 9101)")
@@ -28,7 +28,7 @@ Public Class SelsaTorTests
     End Sub
 
     Private Sub Aufräumen()
-        DBSExecute("DELETE FROM Mitarbeiter WHERE ID IN (9101, 9102)")
+        DBSExecute("DELETE FROM Mitarbeiter WHERE ID IN (9101, 9102, 9103)")
         DBSExecute("DELETE FROM Adressenstamm WHERE Kunden_Nr LIKE 'K91%'")
         DBSExecute("DELETE FROM Zusatzadressen WHERE Kunden_Nr LIKE 'K91%'")
         DBSExecute("DELETE FROM AdressenLaendereinschraenkung WHERE Mitarbeiternummer = 9101")
@@ -114,11 +114,13 @@ Public Class SelsaTorTests
         Dim zeilen As New List(Of DataRow), angezeigt As Integer
         BeiDialog(Of frmMitarbeiterauswahl)(Sub(f)
                                                 angezeigt = f.gvMitarbeiter.RowCount
+                                                f.gvMitarbeiter.SelectRow(0) : f.gvMitarbeiter.SelectRow(1)
                                                 f.btnÜbernehmen.PerformClick()
                                             End Sub)
-        Assert.True(Mitarbeiter.MitarbeiterAuswahl(9101, False, zeilen, New List(Of Integer) From {9102}))
-        Assert.Equal(1, angezeigt)
-        Assert.Equal("Bernd Test", zeilen.Single()("Name"))
+        ' zwei von dreien: Bernd Test (9102) bleibt außen vor
+        Assert.True(Mitarbeiter.MitarbeiterAuswahl(9101, True, zeilen, New List(Of Integer) From {9101, 9103}))
+        Assert.Equal(2, angezeigt)
+        Assert.Equal({"Anna Test", "Clara Test"}, zeilen.Select(Function(r) CStr(r("Name"))))
 
         zeilen.Clear()
         Abbrechen(Of frmMitarbeiterauswahl)()

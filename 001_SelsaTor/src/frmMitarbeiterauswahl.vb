@@ -33,7 +33,7 @@ Partial Friend Class frmMitarbeiterauswahl
             If OnlyTheseIDs IsNot Nothing Then
                 ' Nur diese Mitarbeiter (eine leere Liste: keiner)
                 For Each ID As Integer In OnlyTheseIDs
-                    DBSParameterAdd(Parameter, ID, "[ID]", OleDbType.Integer, 0)
+                    DBSParameterAdd(Parameter, ID, "[ID" & Parameter.Count & "]", OleDbType.Integer, 0)
                 Next
                 sql &= If(Parameter.Count > 0, " WHERE [ID] IN (" & String.Join(",", Enumerable.Repeat("?", Parameter.Count)) & ")", " WHERE 1=0")
             End If
