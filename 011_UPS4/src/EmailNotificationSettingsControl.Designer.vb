@@ -58,7 +58,7 @@ Partial Class EmailNotificationSettingsControl
         Me.gbAddressSource.Controls.Add(Me.lblAddress)
         Me.gbAddressSource.Location = New System.Drawing.Point(0, 51)
         Me.gbAddressSource.Name = "gbAddressSource"
-        Me.gbAddressSource.Size = New System.Drawing.Size(329, 82)
+        Me.gbAddressSource.Size = New System.Drawing.Size(384, 82)
         Me.gbAddressSource.TabIndex = 10
         Me.gbAddressSource.Text = "gbAddressSource"
         Me.gbAddressSource.Controls.SetChildIndex(Me.lblAddress, 0)
@@ -78,7 +78,7 @@ Partial Class EmailNotificationSettingsControl
         Me.BackColor = System.Drawing.Color.White
         Me.Controls.Add(Me.gbAddressSource)
         Me.Name = "EmailNotificationSettingsControl"
-        Me.Size = New System.Drawing.Size(329, 159)
+        Me.Size = New System.Drawing.Size(384, 159)
         Me.Controls.SetChildIndex(Me.lblSubjectType, 0)
         Me.Controls.SetChildIndex(Me.cmbSubjectType, 0)
         Me.Controls.SetChildIndex(Me.gbAddressSource, 0)

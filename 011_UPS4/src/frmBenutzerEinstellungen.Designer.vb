@@ -26,16 +26,16 @@ Partial Class frmBenutzerEinstellungen
         '
         'EmailNotificationSettingsControl1
         '
-        Me.EmailNotificationSettingsControl1.Location = New System.Drawing.Point(12, 12)
+        Me.EmailNotificationSettingsControl1.Dock = System.Windows.Forms.DockStyle.Top
         Me.EmailNotificationSettingsControl1.Name = "EmailNotificationSettingsControl1"
-        Me.EmailNotificationSettingsControl1.Size = New System.Drawing.Size(329, 159)
+        Me.EmailNotificationSettingsControl1.Size = New System.Drawing.Size(349, 190)
         Me.EmailNotificationSettingsControl1.TabIndex = 0
         '
         'cmdSave
         '
         Me.cmdSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdSave.Image = My.Resources.Images24x24.disk_blue
-        Me.cmdSave.Location = New System.Drawing.Point(127, 181)
+        Me.cmdSave.Location = New System.Drawing.Point(147, 212)
         Me.cmdSave.Name = "cmdSave"
         Me.cmdSave.Size = New System.Drawing.Size(104, 48)
         Me.cmdSave.TabIndex = 1
@@ -46,7 +46,7 @@ Partial Class frmBenutzerEinstellungen
         Me.cmdCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmdCancel.Image = My.Resources.Images24x24.delete
-        Me.cmdCancel.Location = New System.Drawing.Point(237, 181)
+        Me.cmdCancel.Location = New System.Drawing.Point(257, 212)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(104, 48)
         Me.cmdCancel.TabIndex = 2
@@ -57,7 +57,7 @@ Partial Class frmBenutzerEinstellungen
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.cmdCancel
-        Me.ClientSize = New System.Drawing.Size(353, 241)
+        Me.ClientSize = New System.Drawing.Size(373, 272)
         Me.Controls.Add(Me.cmdCancel)
         Me.Controls.Add(Me.cmdSave)
         Me.Controls.Add(Me.EmailNotificationSettingsControl1)
@@ -65,6 +65,7 @@ Partial Class frmBenutzerEinstellungen
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmBenutzerEinstellungen"
+        Me.Padding = New System.Windows.Forms.Padding(12)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Benutzereinstellungen"
         Me.ResumeLayout(False)

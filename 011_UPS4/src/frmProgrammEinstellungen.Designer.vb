@@ -75,10 +75,11 @@ Partial Class frmProgrammEinstellungen
         '
         Me.tabUpsAccount.Controls.Add(Me.UpsAccountSettingsControl1)
         Me.tabUpsAccount.Name = "tabUpsAccount"
+        Me.tabUpsAccount.Padding = New System.Windows.Forms.Padding(8)
         '
         'UpsAccountSettingsControl1
         '
-        Me.UpsAccountSettingsControl1.Location = New System.Drawing.Point(8, 8)
+        Me.UpsAccountSettingsControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.UpsAccountSettingsControl1.Name = "UpsAccountSettingsControl1"
         Me.UpsAccountSettingsControl1.Size = New System.Drawing.Size(395, 110)
         Me.UpsAccountSettingsControl1.TabIndex = 0
@@ -164,38 +165,40 @@ Partial Class frmProgrammEinstellungen
         '
         Me.tabPicUp.Controls.Add(Me.PickUpSettingsControl1)
         Me.tabPicUp.Name = "tabPicUp"
+        Me.tabPicUp.Padding = New System.Windows.Forms.Padding(8)
         '
         'PickUpSettingsControl1
         '
-        Me.PickUpSettingsControl1.Location = New System.Drawing.Point(8, 8)
+        Me.PickUpSettingsControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PickUpSettingsControl1.Name = "PickUpSettingsControl1"
         Me.PickUpSettingsControl1.Size = New System.Drawing.Size(386, 93)
         Me.PickUpSettingsControl1.TabIndex = 0
         '
         'tabPayment
         '
-        Me.tabPayment.Controls.Add(Me.rgPaymentType)
         Me.tabPayment.Controls.Add(Me.PrepaidControl1)
         Me.tabPayment.Controls.Add(Me.ThirdPartyShipperBillingControl1)
+        Me.tabPayment.Controls.Add(Me.rgPaymentType)
         Me.tabPayment.Name = "tabPayment"
+        Me.tabPayment.Padding = New System.Windows.Forms.Padding(8)
         '
         'rgPaymentType
         '
-        Me.rgPaymentType.Location = New System.Drawing.Point(8, 8)
+        Me.rgPaymentType.Dock = System.Windows.Forms.DockStyle.Top
         Me.rgPaymentType.Name = "rgPaymentType"
         Me.rgPaymentType.Size = New System.Drawing.Size(395, 28)
         Me.rgPaymentType.TabIndex = 0
         '
         'PrepaidControl1
         '
-        Me.PrepaidControl1.Location = New System.Drawing.Point(8, 44)
+        Me.PrepaidControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PrepaidControl1.Name = "PrepaidControl1"
         Me.PrepaidControl1.Size = New System.Drawing.Size(390, 150)
         Me.PrepaidControl1.TabIndex = 1
         '
         'ThirdPartyShipperBillingControl1
         '
-        Me.ThirdPartyShipperBillingControl1.Location = New System.Drawing.Point(8, 44)
+        Me.ThirdPartyShipperBillingControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ThirdPartyShipperBillingControl1.Name = "ThirdPartyShipperBillingControl1"
         Me.ThirdPartyShipperBillingControl1.Size = New System.Drawing.Size(408, 73)
         Me.ThirdPartyShipperBillingControl1.TabIndex = 2

@@ -79,7 +79,7 @@ Public Class frmProgrammEinstellungen
             ThirdPartyShipperBillingControl1.SetSource(_payment.BillThirdPartyShipperBillingSettings)
         End If
         PrepaidControl1.Visible = (_payment.PaymentType = TransportationPaymentOptions.Prepaid)
-        ThirdPartyShipperBillingControl1.Visible = Not PrepaidControl1.Visible
+        ThirdPartyShipperBillingControl1.Visible = (_payment.PaymentType <> TransportationPaymentOptions.Prepaid)
     End Sub
 
     Private Sub Geändert(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpsAccountSettingsControl1.ConfigSettingsChanged, PickUpSettingsControl1.ConfigSettingsChanged, PrepaidControl1.PropertyChanged, ThirdPartyShipperBillingControl1.PropertyChanged, txtFirmenname.EditValueChanged, txtPaketbezeichnung.EditValueChanged, txtDatenpfad.EditValueChanged
