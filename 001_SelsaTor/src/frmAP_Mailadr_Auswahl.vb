@@ -16,6 +16,8 @@ Public Class frmAP_Mailadr_Auswahl
             KontakteLaden()
 
         Catch ex As Exception
+            Universal4.FileIO.WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
+            XtraMessageBox.Show("Die Ansprechpartner konnten nicht geladen werden." & vbCrLf & ex.Message, "Fehler beim Laden", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
 
