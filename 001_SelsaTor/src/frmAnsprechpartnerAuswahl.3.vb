@@ -79,7 +79,7 @@ Partial Friend Class frmAnsprechpartnerAuswahl
                 Select Case e.Button
                     Case MouseButtons.Left
                         ' A double click selects the row under the pointer before accepting it.
-                        If e.Clicks = 2 Then
+                        If e.Clicks = 2 AndAlso ghi.InRow Then
                             GV_Ansprechpartner.SelectRow(ghi.RowHandle)
 
                             Übernehmen()

@@ -200,7 +200,7 @@ Partial Friend Class frmArtikelauswahl
             Dim hitInfo As GridHitInfo = gvArtikelauswahl.CalcHitInfo(e.Location)
             Select Case e.Button
                 Case MouseButtons.Left
-                    If e.Clicks = 2 Then
+                    If e.Clicks = 2 AndAlso hitInfo.InRow Then
                         ' SelectRow adds the clicked row to the current selection. With
                         ' MultiSelect on, rows selected earlier are taken over as well.
                         gvArtikelauswahl.SelectRow(hitInfo.RowHandle)

@@ -76,8 +76,8 @@ Partial Friend Class frmMitarbeiterauswahl
     'Doppelklick mit der linken Maustaste auf eine Zeile wählt diese aus und übernimmt sie
     Private Sub gvMitarbeiter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gvMitarbeiter.MouseDown
         Try
-            If e.Button = MouseButtons.Left AndAlso e.Clicks = 2 Then
-                Dim hitInfo As GridHitInfo = gvMitarbeiter.CalcHitInfo(e.Location)
+            Dim hitInfo As GridHitInfo = gvMitarbeiter.CalcHitInfo(e.Location)
+            If e.Button = MouseButtons.Left AndAlso e.Clicks = 2 AndAlso hitInfo.InRow Then
                 gvMitarbeiter.SelectRow(hitInfo.RowHandle)
                 Übernehmen()
             End If

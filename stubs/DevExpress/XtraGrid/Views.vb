@@ -604,6 +604,12 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid.ViewInfo
     ''' </summary>
     Public Class GridHitInfo
         Public Property RowHandle As Integer
+        ''' <summary>Der Punkt liegt auf einer Datenzeile.</summary>
+        Public ReadOnly Property InRow As Boolean
+            Get
+                Return RowHandle >= 0
+            End Get
+        End Property
     End Class
 
 End Namespace
