@@ -79,7 +79,7 @@ Public Class frmProjektauswahl
             Me.tlProjekte.ExpandAll()
 
         Catch ex As Exception
-
+            WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
         End Try
     End Sub
 
