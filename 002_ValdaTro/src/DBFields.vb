@@ -129,7 +129,7 @@ Public Class DBFields
 
 					If WhereConditionForUpdate.Length > 0 Then
 						'WHERE-Bedingung für Update hinzufügen
-						If Not Trim(WhereConditionForUpdate).StartsWith("WHERE") Then
+						If Not Trim(WhereConditionForUpdate).ToUpper.StartsWith("WHERE") Then
 							Result &= " WHERE "
 						Else
 							Result &= " "
@@ -206,6 +206,12 @@ Public Class DBFields
 							Case DBFieldArray.DatenTyp.TextMemo
 								Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "='" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 								FirstWhereCondition = False
+							Case DBFieldArray.DatenTyp.NText
+								Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+								FirstWhereCondition = False
+							Case DBFieldArray.DatenTyp.NTextMemo
+								Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+								FirstWhereCondition = False
 							Case DBFieldArray.DatenTyp.ZahlINT
 								Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=" & NINI(FieldArray(i).FieldValue)
 								FirstWhereCondition = False
@@ -220,6 +226,7 @@ Public Class DBFields
 									If CDate(FieldArray(i).FieldValue).Year < 1800 Then
 										'Pro SQL/ADO Fehler: "String was not recognized as a valid DateTime."
 										FieldsMissing = True
+										Return ""
 									Else
 										If DatabaseType = Database.EnumConnectionType.Access Then
 											Result &= IIf(Not FirstWhereCondition, " AND ", "")
@@ -233,6 +240,7 @@ Public Class DBFields
 									End If
 								Else
 									FieldsMissing = True
+									Return ""
 								End If
 							Case Else
 						End Select
@@ -299,6 +307,12 @@ Public Class DBFields
 						FirstWhereCondition = False
 					Case DBFieldArray.DatenTyp.TextMemo
 						Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "='" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+						FirstWhereCondition = False
+					Case DBFieldArray.DatenTyp.NText
+						Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+						FirstWhereCondition = False
+					Case DBFieldArray.DatenTyp.NTextMemo
+						Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 						FirstWhereCondition = False
 					Case DBFieldArray.DatenTyp.ZahlINT
 						Result &= IIf(Not FirstWhereCondition, " AND ", "") & NINS(FieldArray(i).FieldName) & "=" & NINI(FieldArray(i).FieldValue)
@@ -384,6 +398,10 @@ Public Class DBFields
 			Result = Result & "SELECT ISNULL(MAX(" & IDField & "), 0) + 1, "
 			For i As Integer = 0 To Me.FieldArray.Count - 1
 				Select Case FieldArray(i).FieldType
+					Case DBFieldArray.DatenTyp.NText
+						Result &= "N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+					Case DBFieldArray.DatenTyp.NTextMemo
+						Result &= "N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 					Case DBFieldArray.DatenTyp.Text
 						Result &= "'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 					Case DBFieldArray.DatenTyp.TextMemo
@@ -450,13 +468,17 @@ Public Class DBFields
 			For i As Integer = 0 To Me.FieldArray.Count - 1
 				'Condition
 				Result &= NINS(FieldArray(i).FieldName)
-				If FieldArray(i).FieldType = DBFieldArray.DatenTyp.TextMemo Then
+				If FieldArray(i).FieldType = DBFieldArray.DatenTyp.TextMemo OrElse FieldArray(i).FieldType = DBFieldArray.DatenTyp.NTextMemo Then
 					Result &= " LIKE "
 				Else
 					Result &= " = "
 				End If
 				'Value
 				Select Case FieldArray(i).FieldType
+					Case DBFieldArray.DatenTyp.NText
+						Result &= "N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
+					Case DBFieldArray.DatenTyp.NTextMemo
+						Result &= "N'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 					Case DBFieldArray.DatenTyp.Text
 						Result &= "'" & NINS(FieldArray(i).FieldValue).Replace("'", "''") & "'"
 					Case DBFieldArray.DatenTyp.TextMemo
