@@ -69,9 +69,12 @@ Public Class DBFile
             Dim TextInhalt() As Byte
             ' The whole file is held in memory. Length is a Long narrowed to Integer here, so a
             ' file over 2 GB throws and the method returns False.
-            TextInhalt = dBinaryReader.ReadBytes(dBinaryFileStream.Length)
-            dBinaryReader.Close()
-            dBinaryFileStream.Close()
+            Try
+                TextInhalt = dBinaryReader.ReadBytes(dBinaryFileStream.Length)
+            Finally
+                dBinaryReader.Close()
+                dBinaryFileStream.Close()
+            End Try
 
             ' Checksummen generieren
             If MD5Checksum = "" Then
@@ -143,9 +146,9 @@ Public Class DBFile
             Dim NewChecksum As String = GetMD5Checksum(FilePath)
 
             SFS.Clear()
-            ' The rows below are read by the literal column names ID, FileName and ContentType,
-            ' whatever field names were configured.
-            SQL = "SELECT ID, FileName, ContentType FROM " & STR.TableName & " WHERE " & STR.ChecksumField & " = '" & NewChecksum & "'"
+            ' The configured columns are aliased so that the rows below can be read by the
+            ' literal column names ID, FileName and ContentType.
+            SQL = "SELECT " & STR.IDField & " AS ID, " & STR.NameField & " AS FileName, " & STR.ContentTypeField & " AS ContentType FROM " & STR.TableName & " WHERE " & STR.ChecksumField & " = '" & NewChecksum & "'"
             ExecuteSelect.ExecuteSelect(dt, SQL, True)
 
             If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
@@ -192,9 +195,12 @@ Public Class DBFile
 
                     Dim fs As New IO.FileStream(dSaveFileDialog.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                     Dim bw As New IO.BinaryWriter(fs)
-                    bw.Write(DatenInhalt)
-                    bw.Close()
-                    fs.Close()
+                    Try
+                        bw.Write(DatenInhalt)
+                    Finally
+                        bw.Close()
+                        fs.Close()
+                    End Try
 
                     ' The hash is taken from the file written to disk, so the check covers the
                     ' saved copy.
