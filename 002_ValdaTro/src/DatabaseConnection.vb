@@ -26,7 +26,12 @@ Public Class DatabaseConnection
         Dim DialogResult As DialogResult
     End Structure
     Public Shared Function CollectServerSQL() As List(Of String)
-        Return CollectServerSQL()
+        ' Die SQL Server im Netz, eine benannte Instanz als "Server\Instanz".
+        Dim Server As New List(Of String)
+        For Each Zeile As DataRow In Sql.SqlDataSourceEnumerator.Instance.GetDataSources.Rows
+            Server.Add(NINS(Zeile("ServerName")) & If(NINS(Zeile("InstanceName")).Length = 0, "", "\" & NINS(Zeile("InstanceName"))))
+        Next
+        Return Server
     End Function
 #Region ""
     ''' <summary>
@@ -169,7 +174,7 @@ Public Class DatabaseConnection
                         Return Nothing
                     End If
                 Case 3
-                    If DBConnect(DBConnection, myStruct.Address, myStruct.Server, myStruct.Database, myStruct.User, CType(myStruct.Password, EnumConnectionType), True) = EnumConnectionType.keine Then
+                    If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, myStruct.Type, True) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
                 Case Else
@@ -414,7 +419,7 @@ Public Class DatabaseConnection
                         Return Nothing
                     End If
                 Case 3
-                    If DBConnect(DBConnection, myStruct.Address, myStruct.Server, myStruct.Database, myStruct.User, CType(myStruct.Password, EnumConnectionType), True) = EnumConnectionType.keine Then
+                    If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, myStruct.Type, True) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
                 Case Else
