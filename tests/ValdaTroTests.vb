@@ -56,7 +56,7 @@ Public Class ValdaTroTests
         Assert.Equal("SET Name=?, Menge=?, Datum=?", p.SetList)
         Assert.Equal("WHERE Name=? AND Menge=? AND Datum=?", p.WhereList)
         Assert.Equal("'O''Neil',12.5,'20240305 09:05:07'", p.RealValueList)
-        Assert.Equal("SET Name='O''Neil', Menge=12.5, Datum='20240305 09:05:07'", p.RealWhereList)
+        Assert.Equal("WHERE Name='O''Neil' AND Menge=12.5 AND Datum='20240305 09:05:07'", p.RealWhereList)
 
         p = Execute.Parameter(Liste, True)
         Assert.Equal("[Name], [Menge], [Datum]", p.c)

@@ -5,6 +5,7 @@ Imports System.Data.OleDb
 Public Class Execute
     Private Shared cn As SqlClient.SqlConnection
     Private Shared AccCn As OleDb.OleDbConnection
+    Private Shared ReadOnly cnLock As New Object
     Public Shared Function Execute(ByRef sqlstr As String, Optional ByRef RetErrStr As String = "", Optional ByRef SqlAffectedRows As Integer = 0, Optional ByVal AutoCloseConnection As Boolean = True) As Boolean
         Try
             Dim tmpCon As DBConnectionParameterData = DBConnectionParameter(0)
@@ -28,6 +29,7 @@ Public Class Execute
                     End Try
 
                 Case EnumConnectionType.SQL
+                    SyncLock cnLock
                     Try
                         Dim ConnectionString As String
                         If tmpCon.Password.Length > 0 Then
@@ -36,6 +38,7 @@ Public Class Execute
                             ConnectionString = "Server=" & tmpCon.Server & ";database= " & tmpCon.Database & " ;User ID =" & tmpCon.User & ";Application Name=" & My.Application.Info.AssemblyName
                         End If
 
+                        If cn IsNot Nothing AndAlso cn.State <> ConnectionState.Closed Then cn.Close()
                         cn = New SqlClient.SqlConnection(ConnectionString)
 
                         If cn.State = ConnectionState.Closed Then cn.Open()
@@ -48,6 +51,7 @@ Public Class Execute
                     Finally
                         If AutoCloseConnection And cn.State <> ConnectionState.Closed Then cn.Close()
                     End Try
+                    End SyncLock
             End Select
         Catch ex As Exception
             RetErrStr = RetErrStr & ex.ToString
@@ -185,28 +189,28 @@ Public Class Execute
                             If InsertBrackets Then
 
                                 .c = .c & ", " & MakeBrackets(DBParameterItem.ParameterName)
-                                If iCount = 0 Then
+                                If iCount = StartIndex Then
                                     .SetList = .SetList & "SET " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
                                     .WhereList = .WhereList & "WHERE " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
-                                    .RealWhereList = .RealWhereList & "SET " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & "WHERE " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
                                 Else
                                     .SetList = .SetList & ", " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
                                     .WhereList = .WhereList & " AND " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
-                                    .RealWhereList = .RealWhereList & ", " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & " AND " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
                                 End If
                             Else
 
                                 .c = .c & ", " & DBParameterItem.ParameterName
-                                If iCount = 0 Then
+                                If iCount = StartIndex Then
 
                                     .SetList = .SetList & "SET " & DBParameterItem.ParameterName & "=?"
                                     .WhereList = .WhereList & "WHERE " & DBParameterItem.ParameterName & "=?"
-                                    .RealWhereList = .RealWhereList & "SET " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & "WHERE " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
                                 Else
 
                                     .SetList = .SetList & ", " & DBParameterItem.ParameterName & "=?"
                                     .WhereList = .WhereList & " AND " & DBParameterItem.ParameterName & "=?"
-                                    .RealWhereList = .RealWhereList & ", " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & " AND " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
                                 End If
                             End If
                             .RealValueList = .RealValueList & "," & MakeRealValue(DBParameterItem)
@@ -216,26 +220,26 @@ Public Class Execute
                             .ValueList = .ValueList & ",?"
                             If InsertBrackets Then
                                 .c = .c & ", " & MakeBrackets(DBParameterItem.ParameterName)
-                                If iCount = 0 Then
+                                If iCount = StartIndex Then
                                     .SetList = .SetList & "SET " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
                                     .WhereList = .WhereList & "WHERE " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
-                                    .RealWhereList = .RealWhereList & "SET " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & "WHERE " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
                                 Else
                                     .SetList = .SetList & ", " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
                                     .WhereList = .WhereList & " AND " & MakeBrackets(DBParameterItem.ParameterName) & "=?"
-                                    .RealWhereList = .RealWhereList & ", " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & " AND " & MakeBrackets(DBParameterItem.ParameterName) & "=" & MakeRealValue(DBParameterItem)
                                 End If
                             Else
                                 .c = .c & ", " & DBParameterItem.ParameterName
-                                If iCount = 0 Then
+                                If iCount = StartIndex Then
                                     .SetList = .SetList & "SET " & DBParameterItem.ParameterName & "=?"
                                     .WhereList = .WhereList & "WHERE " & DBParameterItem.ParameterName & "=?"
-                                    .RealWhereList = .RealWhereList & "SET " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & "WHERE " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
                                 Else
 
                                     .SetList = .SetList & ", " & DBParameterItem.ParameterName & "=?"
                                     .WhereList = .WhereList & " AND " & DBParameterItem.ParameterName & "=?"
-                                    .RealWhereList = .RealWhereList & ", " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
+                                    .RealWhereList = .RealWhereList & " AND " & DBParameterItem.ParameterName & "=" & MakeRealValue(DBParameterItem)
                                 End If
                             End If
                             .RealValueList = .RealValueList & "," & MakeRealValue(DBParameterItem)
@@ -310,7 +314,7 @@ Public Class Execute
                 Return Ret
             Catch ex As Exception
                 WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
-                Return False
+                Return Nothing
             Finally
                 If AutoCloseConnection Then
                     sc.Close()
@@ -350,7 +354,7 @@ Public Class Execute
                         WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
                         Return Nothing
                     Finally
-                        If AutoCloseConnection And Not IsNothing(tmpSQLConnection) Then
+                        If Not IsNothing(tmpSQLConnection) Then
                             tmpSQLConnection.Close()
                         End If
                     End Try
@@ -413,7 +417,7 @@ Public Class Execute
                         WriteErrorLog(ex, Nothing, False, "ERROR.LOG", False)
                         Return Nothing
                     Finally
-                        If AutoCloseConnection And Not IsNothing(tmpSQLConnection) Then
+                        If Not IsNothing(tmpSQLConnection) Then
                             tmpSQLConnection.Close()
                         End If
                     End Try
