@@ -417,7 +417,7 @@ Friend Class GridLayoutFunctions
 
     ''' <summary>
     ''' A path counts as absolute only if its second character is ":" (e.g. "D:\Layouts") or it
-    ''' starts with "//". Any other path is appended to LayoutBasePath.
+    ''' starts with "//" or "\\". Any other path is appended to LayoutBasePath.
     ''' </summary>
     Private Shared Function LayoutStoragePath(Path As String) As String
         Try
@@ -425,7 +425,7 @@ Friend Class GridLayoutFunctions
             If String.IsNullOrEmpty(Path) Then
                 retval = LayoutBasePath
             Else
-                If (Path.IndexOf(":") = 1) Or (Path.StartsWith("//")) Then
+                If (Path.IndexOf(":") = 1) Or (Path.StartsWith("//")) Or (Path.StartsWith("\\")) Then
                     retval = Path
                 Else
                     retval = LayoutBasePath & Path
