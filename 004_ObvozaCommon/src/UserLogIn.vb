@@ -67,6 +67,7 @@ Public Class UserLogIn
         Try
             cmd = cn.GetCommand("SELECT [Nummer], [Name] FROM [Firmenstamm] ORDER BY [Name]")
             Me.setCompanyDataSource(cn.ReadData(cmd))
+            cmd.Dispose()
             cmd = cn.GetCommand("SELECT [Id], [Name] FROM [Mitarbeiter] ORDER BY [Name]")
             Me.setUserDataSource(cn.ReadData(cmd))
         Catch ex As Exception
@@ -183,6 +184,7 @@ Public Class UserLogIn
     ''' <param name="e">Default!</param>
     ''' <remarks></remarks>
     Private Sub cmdLogIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogIn.Click
+        If Me.lstUser.SelectedItem Is Nothing Then Exit Sub
         If LogIn(DirectCast(Me.lstUser.SelectedItem, DevExpress.XtraEditors.Controls.ImageListBoxItem).ImageIndex, Me.txtPassword.Text) Then
             Try
                 FirmData.Init(cn, Convert.ToString(DirectCast(Me.cmbCompany.SelectedItem, DevExpress.XtraEditors.Controls.ImageComboBoxItem).Value))
