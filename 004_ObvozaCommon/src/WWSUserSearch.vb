@@ -98,8 +98,8 @@ Public Class WWSUserSearch
         Dim cmd As System.Data.Common.DbCommand = Nothing
 
         Try
+            cmd = cn.GetCommand
             Using cmd
-                cmd = cn.GetCommand
                 cmd.CommandText = "SELECT [ID], [Name] FROM [Mitarbeiter] ORDER BY [Name]"
 
                 SetDataSource(cn.ReadData(cmd))
