@@ -76,6 +76,7 @@ Public Class ExtInputBox
 
     Public Function ShowMe(ByVal Text As String, Optional ByVal Caption As String = Nothing, Optional ByVal DefaultInput As String = Nothing, Optional ByVal HeaderText As String = Nothing, Optional ByVal Icon As IconTypes = IconTypes.KeinIcon, Optional ByVal TextPosition As System.Drawing.ContentAlignment = ContentAlignment.MiddleCenter, Optional ByVal AllowEnter As Boolean = False) As String
         Try
+            Result = Nothing
             Message.Text = Text
             Message.TextAlign = TextPosition
             If Caption Is Nothing Then Me.Text = "InputBox" Else Me.Text = Caption
