@@ -253,7 +253,7 @@ Partial Public Class ExtMessageBox
 
                     ' Only one button is shown, so DefaultButton is ignored and Enter triggers Ok.
                     Me.AcceptButton = btnRight
-                    btnMiddle.Focus()
+                    btnRight.Focus()
                 Case Boxes4.ExtMessageBox.Buttons.OKCancel
                     With btnLeft
                         .Visible = False
