@@ -109,50 +109,53 @@ Public Class Datenbank
         ''' </summary>
         Public Overloads Shared Function ShowDialog() As Boolean
             Try
-                Dim frm As New frmDatenbank
+                Using frm As New frmDatenbank
 
-                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Return True
-                Else
-                    Return False
-                End If
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Return True
+                    Else
+                        Return False
+                    End If
+                End Using
             Catch ex As Exception
                 Return False
             End Try
         End Function
         Public Overloads Shared Function ShowDialog(ByVal Datenbank As String) As Boolean
             Try
-                Dim frm As New frmDatenbank
+                Using frm As New frmDatenbank
 
-                ' This overload preselects the Access option, not SQL Server.
-                frm.rbMsAccess.Checked = True
-                frm.teDatenbank.Text = Datenbank
+                    ' This overload preselects the Access option, not SQL Server.
+                    frm.rbMsAccess.Checked = True
+                    frm.teDatenbank.Text = Datenbank
 
-                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Return True
-                Else
-                    Return False
-                End If
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Return True
+                    Else
+                        Return False
+                    End If
+                End Using
             Catch ex As Exception
                 Return False
             End Try
         End Function
         Public Overloads Shared Function ShowDialog(ByVal Server As String, ByVal Datenbank As String, ByVal Benutzer As String) As Boolean
             Try
-                Dim frm As New frmDatenbank
+                Using frm As New frmDatenbank
 
-                frm.rbMsSql.Checked = True
-                frm.teServer.Text = Server
-                frm.teDatenbank.Text = Datenbank
-                ' Password is never prefilled; the user must enter it.
-                frm.ceUseAuthentication.Checked = True
-                frm.teBenutzer.Text = Benutzer
+                    frm.rbMsSql.Checked = True
+                    frm.teServer.Text = Server
+                    frm.teDatenbank.Text = Datenbank
+                    ' Password is never prefilled; the user must enter it.
+                    frm.ceUseAuthentication.Checked = True
+                    frm.teBenutzer.Text = Benutzer
 
-                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Return True
-                Else
-                    Return False
-                End If
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Return True
+                    Else
+                        Return False
+                    End If
+                End Using
             Catch ex As Exception
                 Return False
             End Try
