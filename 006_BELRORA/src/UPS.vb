@@ -207,6 +207,10 @@ Public Class UPS
             End Select
         Next
 
+        fontS.Dispose()
+        fontB.Dispose()
+        fontSurrHead.Dispose()
+        fontHead.Dispose()
         fontS = Nothing
         fontB = Nothing
         fontSurrHead = Nothing
@@ -227,6 +231,8 @@ Public Class UPS
         dlg.Document = upsDokument
         dlg.ShowDialog()
 
+        dlg.Dispose()
+        upsDokument.Dispose()
         dlg = Nothing
         upsDokument = Nothing
     End Sub
