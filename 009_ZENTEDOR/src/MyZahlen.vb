@@ -34,9 +34,9 @@ Public Class MyZahlen
 
    Public Shared Function MyInt(Value As Double, Optional ReturnValueIfError As Integer = -1) As Integer
       Try
-         ' Cutting at the comma takes the integer part in cultures with a decimal comma: 3,7 gives
+         ' Cutting at the culture's decimal separator takes the integer part: 3,7 gives
          ' 3 and -2,9 gives -2.
-         Dim Result As String = Value.ToString.Split(","c)(0)
+         Dim Result As String = Value.ToString.Split({System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator}, StringSplitOptions.None)(0)
          Try
             Dim my As Integer = CInt(Result)
             Return my
