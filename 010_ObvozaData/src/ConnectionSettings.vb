@@ -15,6 +15,7 @@ Public Class ConnectionSettings
 	''' without it index 1.
 	''' </summary>
 	Private myItemOffset As Integer = 1
+	Private myLoadingSettings As Boolean = False
 
 	Public Sub New()
 		' This call is required by the Windows Form Designer.
@@ -83,6 +84,7 @@ Public Class ConnectionSettings
 			End If
 		Else
 			' An unknown provider name leaves the selection unchanged.
+			myLoadingSettings = True
 			If (mySettings.ProviderName = AccessConnectionInfo.GetProviderName) Then
 				rgSelection.SelectedIndex = 0 + myItemOffset
 			ElseIf (mySettings.ProviderName = SqlServerConnectionInfo.GetProviderName) Then
@@ -90,6 +92,7 @@ Public Class ConnectionSettings
 			ElseIf (mySettings.ProviderName = iAnywhereConnectionInfo.GetProviderName) Then
 				rgSelection.SelectedIndex = 2 + myItemOffset
 			End If
+			myLoadingSettings = False
 		End If
 	End Sub
 
@@ -121,8 +124,10 @@ Public Class ConnectionSettings
 
 	Private Sub rgSelection_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rgSelection.SelectedIndexChanged
 		If (connectorControl Is Nothing = False) Then
-			' Replacing a connector drops the loaded settings, so the next connector opens empty.
-			mySettings = Nothing
+			' Replacing a connector outside LoadSettings drops the loaded settings, so the next connector opens empty.
+			If (myLoadingSettings = False) Then
+				mySettings = Nothing
+			End If
 			Me.Controls.Remove(connectorControl)
 			connectorControl.Dispose()
 			connectorControl = Nothing
