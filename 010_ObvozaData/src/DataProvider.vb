@@ -616,7 +616,7 @@ Public Class DataProvider
 					SqlString = SqlString.Remove(start + 1, 4)
 					SqlString = SqlString.Insert(start + 1, "CINT")
 			End Select
-			start = SqlString.IndexOf(" CAST(", StringComparison.OrdinalIgnoreCase)
+			start = SqlString.IndexOf(" CAST(", start + 1, StringComparison.OrdinalIgnoreCase)
 		End While
 		Return SqlString
 	End Function
@@ -758,6 +758,11 @@ Public Class DataProvider
 	Protected Overridable Sub Dispose(ByVal disposing As Boolean)
 		If Not Me.disposedValue Then
 			If disposing Then
+				If Transes.Count <> 0 Then
+					Transes.Peek.Dispose()
+					Transes.Clear()
+				End If
+				If cn IsNot Nothing Then cn.Dispose()
 			End If
 
 		End If
