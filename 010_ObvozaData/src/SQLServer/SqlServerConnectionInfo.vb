@@ -186,20 +186,20 @@ Public Class SqlServerConnectionInfo
     Public Overrides Sub SetConfigurationSettings(ByVal ConnectionSettings As ConnectionStringSettings)
         ' Serverame
         Dim ResultMatch As Match
-        ' Only a name made of letters, digits and underscores and followed by ';' matches. Names
-        ' such as "srv\inst" or "srv.local" fail, and the field keeps its previous value.
+        ' The name runs up to the next ';' or the end of the string, so names such as "srv\inst"
+        ' or "srv.local" match. If no name is found, the field keeps its previous value.
         ' GetConnectionString always writes ';' after the server and database names.
-        ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Data Source\s*=\s*(?'ServerName'\w+)[;$]")
+        ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Data Source\s*=\s*(?'ServerName'[^;]+?)\s*(?:;|$)")
         If ResultMatch.Groups("ServerName").Success Then
             myServerName = ResultMatch.Groups("ServerName").Value
         End If
         ' Database name
-        ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Initial Catalog\s*=\s*(?'DatabaseName'\w+)[;$]")
+        ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Initial Catalog\s*=\s*(?'DatabaseName'[^;]+?)\s*(?:;|$)")
         If ResultMatch.Groups("DatabaseName").Success Then
             myDatabaseName = ResultMatch.Groups("DatabaseName").Value
         End If
         ' Use integrated security ?
-        If Regex.IsMatch(ConnectionSettings.ConnectionString, "Integrated Security\s*=\s*SSPI$") Then
+        If Regex.IsMatch(ConnectionSettings.ConnectionString, "Integrated Security\s*=\s*(?i:SSPI|true)\s*(?:;|$)") Then
             myIntegratedSecurity = True
         Else
             myIntegratedSecurity = False
@@ -209,7 +209,7 @@ Public Class SqlServerConnectionInfo
                 myUserName = ResultMatch.Groups("UserName").Value
             End If
             ' Userpassword
-            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'[\w\s\d]*)$")
+            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'[^;]*?)\s*(?:;|$)")
             If ResultMatch.Groups("Password").Success Then
                 myPassword = ResultMatch.Groups("Password").Value
             End If
