@@ -212,9 +212,9 @@ Public Class iAnywhereConnectionInfo
 			If m.Groups("UserName").Success Then myUserName = m.Groups("UserName").Value
 
 			' ------------------------------ Password ------------
-			m = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'[\w\s\d]*)$")
-			' The password must be the last entry in the string and may contain only letters,
-			' digits, underscores and whitespace. If it doesn't match, the old value is kept.
+			m = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'.*)$")
+			' The password must be the last entry in the string and takes every character up to
+			' its end. If it doesn't match, the old value is kept.
 			If m.Groups("Password").Success Then myPassword = m.Groups("Password").Value
 
 		End If
