@@ -20,6 +20,13 @@ Public Class CreditCardControl
 
 		LoadText()
 		LoadCardType()
+		AddHandler Disposed, AddressOf DetachSource
+	End Sub
+
+	Private Sub DetachSource(sender As Object, e As EventArgs)
+		If _source IsNot Nothing Then
+			RemoveHandler _source.PropertyChanged, AddressOf ChangeNotifier
+		End If
 	End Sub
 
 	Private Sub LoadText()
