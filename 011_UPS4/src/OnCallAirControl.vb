@@ -101,11 +101,11 @@ Public Class OnCallAirControl
     End Sub
 
     Private Sub ParseTime(ByVal sender As Object, ByVal e As ConvertEventArgs)
-        ' The time is stored as a short-time string in the current culture's pattern. FormatTime
+        ' The time is stored as a 24-hour "HH:mm" string, independent of the current culture. FormatTime
         ' expects hours in the first two characters and minutes in the last two.
         If e.DesiredType Is GetType(String) Then
             Dim timeDate As Date = CDate(e.Value)
-            Dim extractedTime As String = timeDate.ToString("t")
+            Dim extractedTime As String = timeDate.ToString("HH:mm", System.Globalization.CultureInfo.InvariantCulture)
             e.Value = extractedTime
         End If
     End Sub
