@@ -110,7 +110,8 @@ Public Class PaymentSettings
             Me.Item("creditCardSettings") = value
             ' The card is also given to PrepaidSettings, so its CreditCardOptions and its change
             ' notifications follow the new card.
-            CType(Me.Item("prepaidSettings"), PrepaidSettings).SetCreditCardOptions(value)
+            Dim prepaid As PrepaidSettings = TryCast(Me.Item("prepaidSettings"), PrepaidSettings)
+            If prepaid IsNot Nothing Then prepaid.SetCreditCardOptions(value)
         End Set
     End Property
 
