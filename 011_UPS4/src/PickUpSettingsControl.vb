@@ -3,6 +3,7 @@ Imports System.Configuration
 Public Class PickUpSettingsControl
 
     Private _config As Configuration
+    Private _pickUpSettings As PickUpSettings
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
@@ -49,6 +50,10 @@ Public Class PickUpSettingsControl
             Me.txtPicUpEnd.DataBindings.Remove(MyBinding)
         End If
         Me.txtPicUpEnd.DataBindings.Add("EditValue", PickUpSettings, "PicUpEnd", False, DataSourceUpdateMode.OnPropertyChanged)
+        If _pickUpSettings IsNot Nothing Then
+            RemoveHandler _pickUpSettings.PropertyChanged, AddressOf ChangeNotifier
+        End If
+        _pickUpSettings = PickUpSettings
         AddHandler PickUpSettings.PropertyChanged, AddressOf ChangeNotifier
     End Sub
     Public Sub SaveSettings()
