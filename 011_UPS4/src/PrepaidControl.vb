@@ -48,6 +48,9 @@ Public Class PrepaidControl
                 _source = NewValue
                 AddHandler _source.PropertyChanged, AddressOf ChangeNotifier
                 BindControls()
+                'point an existing card control at the new source's card data
+                Dim existingCardControl As CreditCardControl = TryCast(pnlControl.Controls("CreditCard"), CreditCardControl)
+                If existingCardControl IsNot Nothing Then existingCardControl.Source = _source.CreditCardOptions
             End If
         End Set
     End Property
@@ -74,6 +77,7 @@ Public Class PrepaidControl
                 'remove all controls
                 If Not pnlControl.Controls("CreditCard") Is Nothing Then
                     ' Clear removes every child of pnlControl, not just the card control.
+                    pnlControl.Controls("CreditCard").Dispose()
                     pnlControl.Controls.Clear()
                 End If
         End Select
