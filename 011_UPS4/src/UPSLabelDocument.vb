@@ -28,7 +28,7 @@ Public Class UPSLabelDocument
                 e.Graphics.DrawImage(_image, 0, 0, 672, 392)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 End Class
