@@ -121,10 +121,10 @@ Public Class cPaketbestätigung
     ''' </summary>
     Private Sub Printing(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)
         Try
-            Dim Font12 As New System.Drawing.Font("Arial", 12, FontStyle.Regular)
-            Dim Font12Bold As New System.Drawing.Font("Arial", 12, FontStyle.Bold)
-            Dim Font14BoldItalic As New System.Drawing.Font("Arial", 14, FontStyle.Italic Or FontStyle.Bold)
-            Dim Font18BoldItalic As New System.Drawing.Font("Arial", 18, FontStyle.Italic Or FontStyle.Bold)
+            Using Font12 As New System.Drawing.Font("Arial", 12, FontStyle.Regular), _
+                Font12Bold As New System.Drawing.Font("Arial", 12, FontStyle.Bold), _
+                Font14BoldItalic As New System.Drawing.Font("Arial", 14, FontStyle.Italic Or FontStyle.Bold), _
+                Font18BoldItalic As New System.Drawing.Font("Arial", 18, FontStyle.Italic Or FontStyle.Bold)
 
             With e.Graphics
                 ' Index 0 is the body line height, 1 the block header and 2 the sheet title.
@@ -212,6 +212,7 @@ Public Class cPaketbestätigung
                     End Select
                 Next
             End With
+            End Using
         Catch ex As Exception
             Universal4.FileIO.WriteErrorLog(ex, Nothing, True, "ERROR.LOG", False)
         End Try
