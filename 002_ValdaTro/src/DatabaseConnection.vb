@@ -85,9 +85,9 @@ Public Class DatabaseConnection
             ' DBSConnect's result overwrites Type, so a failed connection turns Type into keine
             ' and triggers the single re-entry below.
             Select Case myStruct.Type
-                Case 2
+                Case EnumConnectionType.Access
                     myStruct.Type = DBSConnect(myStruct.Database)
-                Case 1
+                Case EnumConnectionType.SQLServer
                     ' Type 1 is connected as SQL Server. The Windows authentication flag comes
                     ' from the WinAuth key, not from the structure.
                     myStruct.Type = DBSConnect(myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False)))
@@ -101,12 +101,12 @@ Public Class DatabaseConnection
                     Return Nothing
                 End If
                 Select Case myStruct.Type
-                    Case 2
+                    Case EnumConnectionType.Access
                         If DBSConnect(myStruct.Database) = EnumConnectionType.keine Then
                             XtraMessageBox.Show("Es konnte keine Verbindung mit der Datenbank hergestellt werden." & vbNewLine & "Bitte überprüfen Sie Ihre Einstellungen.", "Keine Verbindung", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Return Nothing
                         End If
-                    Case 1
+                    Case EnumConnectionType.SQLServer
                         If DBSConnect(myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False))) = EnumConnectionType.keine Then
                             XtraMessageBox.Show("Es konnte keine Verbindung mit der Datenbank hergestellt werden." & vbNewLine & "Bitte überprüfen Sie Ihre Einstellungen.", "Keine Verbindung", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Return Nothing
@@ -153,7 +153,7 @@ Public Class DatabaseConnection
             End If
 
             Select Case myStruct.Type
-                Case 2
+                Case EnumConnectionType.Access
                     If DBConnect(DBConnection, myStruct.Database) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
@@ -169,11 +169,11 @@ Public Class DatabaseConnection
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLite) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
-                Case 1
+                Case EnumConnectionType.SQLServer
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False))) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
-                Case 3
+                Case EnumConnectionType.Universal
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, myStruct.Type, True) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
@@ -240,9 +240,9 @@ Public Class DatabaseConnection
 
             'Verbindung herstellen
             Select Case DBType
-                Case 2
+                Case EnumConnectionType.Access
                     DBType = Universal4.Database.DBSConnect(Database)
-                Case 1
+                Case EnumConnectionType.SQLServer
                     DBType = Universal4.Database.DBSConnect(Server, Database, Username, Password, EnumConnectionType.SQLServer, WindowsAuth)
             End Select
 
@@ -312,9 +312,9 @@ Public Class DatabaseConnection
             End If
 
             Select Case myStruct.Type
-                Case 2
+                Case EnumConnectionType.Access
                     myStruct.Type = DBSConnect(myStruct.Database)
-                Case 1
+                Case EnumConnectionType.SQLServer
                     myStruct.Type = DBSConnect(myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False)))
             End Select
 
@@ -324,7 +324,7 @@ Public Class DatabaseConnection
                     Return Nothing
                 End If
                 Select Case myStruct.Type
-                    Case 2
+                    Case EnumConnectionType.Access
                         If DBSConnect(myStruct.Database) = EnumConnectionType.keine Then
                             ' AutoConnect is cleared only when the re-entered settings also fail
                             ' to connect.
@@ -332,7 +332,7 @@ Public Class DatabaseConnection
                             XtraMessageBox.Show("Es konnte keine Verbindung mit der Datenbank hergestellt werden." & vbNewLine & "Bitte überprüfen Sie Ihre Einstellungen.", "Keine Verbindung", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Return Nothing
                         End If
-                    Case 1
+                    Case EnumConnectionType.SQLServer
                         If DBSConnect(myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False))) = EnumConnectionType.keine Then
                             INISWrite("Connection", "AutoConnect", False)
                             XtraMessageBox.Show("Es konnte keine Verbindung mit der Datenbank hergestellt werden." & vbNewLine & "Bitte überprüfen Sie Ihre Einstellungen.", "Keine Verbindung", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -398,7 +398,7 @@ Public Class DatabaseConnection
             End If
 
             Select Case myStruct.Type
-                Case 2
+                Case EnumConnectionType.Access
                     If DBConnect(DBConnection, myStruct.Database) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
@@ -414,11 +414,11 @@ Public Class DatabaseConnection
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLite) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
-                Case 1
+                Case EnumConnectionType.SQLServer
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, EnumConnectionType.SQLServer, NINB(INISRead("Connection", "WinAuth", False, , True, False))) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
-                Case 3
+                Case EnumConnectionType.Universal
                     If DBConnect(DBConnection, myStruct.Address, myStruct.Database, myStruct.User, myStruct.Password, myStruct.Type, True) = EnumConnectionType.keine Then
                         Return Nothing
                     End If
