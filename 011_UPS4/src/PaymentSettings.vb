@@ -110,8 +110,7 @@ Public Class PaymentSettings
             Me.Item("creditCardSettings") = value
             ' The card is also given to PrepaidSettings, so its CreditCardOptions and its change
             ' notifications follow the new card.
-            Dim prepaid As PrepaidSettings = TryCast(Me.Item("prepaidSettings"), PrepaidSettings)
-            If prepaid IsNot Nothing Then prepaid.SetCreditCardOptions(value)
+            If Me.PrepaidSettings IsNot Nothing Then Me.PrepaidSettings.SetCreditCardOptions(value)
         End Set
     End Property
 
