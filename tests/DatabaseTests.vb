@@ -173,26 +173,28 @@ Public Class DatabaseTests
             Dim sa As iAnywhereConnectionInfo = CType(einstellungen.ConnectionInfo, iAnywhereConnectionInfo)
             Assert.Equal("WWS", sa.ServerName)
             sa.UserName = "versand"
-            sa.Password = "ups4-neu!"
+            sa.Password = "ups4-neu;!"
             einstellungen.SaveSettings("Rundreise")
         End Using
         Using einstellungen As New ConnectionSettings
             einstellungen.LoadSettings("Rundreise")
             Dim sa As iAnywhereConnectionInfo = CType(einstellungen.ConnectionInfo, iAnywhereConnectionInfo)
-            Assert.Equal({"WWS", "versand", "ups4-neu!"}, {sa.ServerName, sa.UserName, sa.Password})
+            Assert.Equal({"WWS", "versand", "ups4-neu;!"}, {sa.ServerName, sa.UserName, sa.Password})
+            ' Ein ";" im Kennwort beginnt keinen neuen Schlüssel
+            Assert.Equal("ups4-neu;!", New DbConnectionStringBuilder With {.ConnectionString = sa.GetConnectionString}("Password"))
             ' Ein zweites Laden mit anderem Anbieter zeigt dessen gespeicherte Verbindung
             einstellungen.LoadSettings("SqlServer")
             Dim sql As SqlServerConnectionInfo = CType(einstellungen.ConnectionInfo, SqlServerConnectionInfo)
             Assert.Equal({"wwsserver", "wws", "sa"}, {sql.ServerName, sql.DatabaseName, sql.UserName})
             sql.DatabaseName = "archiv"
             sql.ServerName = "wwsserver\SQLEXPRESS"
-            sql.Password = "ge-heim!"
+            sql.Password = "ge-heim;!"
             einstellungen.SaveSettings("Rundreise")
         End Using
         Using einstellungen As New ConnectionSettings
             einstellungen.LoadSettings("Rundreise")
             Dim sql As SqlServerConnectionInfo = CType(einstellungen.ConnectionInfo, SqlServerConnectionInfo)
-            Assert.Equal({"wwsserver\SQLEXPRESS", "archiv", "sa", "ge-heim!"}, {sql.ServerName, sql.DatabaseName, sql.UserName, sql.Password})
+            Assert.Equal({"wwsserver\SQLEXPRESS", "archiv", "sa", "ge-heim;!"}, {sql.ServerName, sql.DatabaseName, sql.UserName, sql.Password})
         End Using
     End Sub
 

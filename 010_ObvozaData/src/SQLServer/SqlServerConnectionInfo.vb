@@ -158,8 +158,8 @@ Public Class SqlServerConnectionInfo
     Public Overrides Function GetConnectionString() As String
         ' With server "srv" and database "db", this builds "Data Source=srv; Initial
         ' Catalog=db;Integrated Security=SSPI". Without integrated security it builds "...;User
-        ' Id=u; Password=p". Values are inserted as they are, so a ';' inside one would start a
-        ' new key.
+        ' Id=u; Password=p". User name and password with ';' or a leading quote are put in
+        ' quotes (Maskieren), so they start no new key.
         Dim myConnectionString As String = String.Empty
         ' First part (Server name and database name)
         myConnectionString = "Data Source=" & _
@@ -172,9 +172,9 @@ Public Class SqlServerConnectionInfo
             myConnectionString &= "Integrated Security=SSPI"
         Else
             myConnectionString &= "User Id=" & _
-                                      UserName & _
+                                      Maskieren(UserName) & _
                                       "; Password=" & _
-                                      Password
+                                      Maskieren(Password)
         End If
         Return myConnectionString
     End Function
@@ -204,14 +204,14 @@ Public Class SqlServerConnectionInfo
         Else
             myIntegratedSecurity = False
             ' Username
-            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "User Id\s*=\s*(?'UserName'[\w\s]*)[;$]")
+            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "User Id\s*=\s*(?'UserName'""(?:[^""]|"""")*""|[\w\s]*)[;$]")
             If ResultMatch.Groups("UserName").Success Then
-                myUserName = ResultMatch.Groups("UserName").Value
+                myUserName = Demaskieren(ResultMatch.Groups("UserName").Value)
             End If
             ' Userpassword
-            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'[^;]*?)\s*(?:;|$)")
+            ResultMatch = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'""(?:[^""]|"""")*""|[^;]*?)\s*(?:;|$)")
             If ResultMatch.Groups("Password").Success Then
-                myPassword = ResultMatch.Groups("Password").Value
+                myPassword = Demaskieren(ResultMatch.Groups("Password").Value)
             End If
         End If
     End Sub

@@ -165,9 +165,9 @@ Public Class iAnywhereConnectionInfo
 			' ServerName "dbdev" gives "DataSourceName=dbdev; Charset=UTF8; Integrated=True".
 			ConnString = "DataSourceName=" & myServerName & "; Charset=UTF8; Integrated=True"
 		Else
-			' The stored user name and password are inserted unchanged between the fixed "; "
-			' separators.
-			ConnString = "DataSourceName=" & myServerName & "; Charset=UTF8;Integrated=No; User Id=" & myUserName & "; Password=" & myPassword
+			' User name and password go between the fixed "; " separators; one with ";" or a leading
+			' quote is put in quotes (Maskieren).
+			ConnString = "DataSourceName=" & myServerName & "; Charset=UTF8;Integrated=No; User Id=" & Maskieren(myUserName) & "; Password=" & Maskieren(myPassword)
 		End If
 		Return ConnString
 	End Function
@@ -206,16 +206,16 @@ Public Class iAnywhereConnectionInfo
 			myIntegratedSecurity = False
 
 			' ------------------------------ User ------------
-			m = Regex.Match(ConnectionSettings.ConnectionString, "User Id\s*=\s*(?'UserName'[\w\s]*)[;$]")
-			' The user name may contain letters, digits, underscores and spaces and must be
-			' followed by ";". With "User Id=1234567; Password=x" this yields "1234567".
-			If m.Groups("UserName").Success Then myUserName = m.Groups("UserName").Value
+			m = Regex.Match(ConnectionSettings.ConnectionString, "User Id\s*=\s*(?'UserName'""(?:[^""]|"""")*""|[\w\s]*)[;$]")
+			' The user name may contain letters, digits, underscores and spaces, or be quoted by
+			' Maskieren, and must be followed by ";". With "User Id=1234567; Password=x" this yields "1234567".
+			If m.Groups("UserName").Success Then myUserName = Demaskieren(m.Groups("UserName").Value)
 
 			' ------------------------------ Password ------------
 			m = Regex.Match(ConnectionSettings.ConnectionString, "Password\s*=\s*(?'Password'.*)$")
 			' The password must be the last entry in the string and takes every character up to
 			' its end. If it doesn't match, the old value is kept.
-			If m.Groups("Password").Success Then myPassword = m.Groups("Password").Value
+			If m.Groups("Password").Success Then myPassword = Demaskieren(m.Groups("Password").Value)
 
 		End If
 
