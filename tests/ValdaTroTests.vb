@@ -34,6 +34,9 @@ Public Class ValdaTroTests
         f.Add("Name", "x", DBFieldArray.DatenTyp.Text)
         f.Add("Datum", New Date(1700, 1, 1), DBFieldArray.DatenTyp.Datum)
         Assert.Equal("UPDATE T SET Name='x' WHERE ID=1", f.CreateQuery(DBFields.QueryType.UPDATE, EnumConnectionType.SQL, "T", "WHERE ID=1"))
+        ' Ein INSERT schreibt für ein solches oder ein leeres Datum NULL
+        f.Add("Geliefert", "", DBFieldArray.DatenTyp.Datum)
+        Assert.Equal("INSERT INTO T (Name, Datum, Geliefert) VALUES ('x', NULL, NULL)", f.CreateQuery(DBFields.QueryType.INSERT, EnumConnectionType.SQL, "T"))
         ' Ein DELETE lässt keine Bedingung weg: ein Datum vor 1800 verhindert es, ein NText-Feld bleibt Bedingung
         Assert.Equal("", f.CreateQuery(DBFields.QueryType.DELETE, EnumConnectionType.SQL, "T"))
         f.Clear()

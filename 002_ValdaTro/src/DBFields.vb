@@ -171,7 +171,10 @@ Public Class DBFields
 							Case DBFieldArray.DatenTyp.ZahlDBL
 								Result &= NIND(FieldArray(i).FieldValue).ToString.Replace(",", ".")
 							Case DBFieldArray.DatenTyp.Datum
-								If DatabaseType = Database.EnumConnectionType.Access Then
+								If Not IsDate(FieldArray(i).FieldValue) OrElse CDate(FieldArray(i).FieldValue).Year < 1800 Then
+									'Ohne gültiges Datum bleibt das Feld leer
+									Result &= "NULL"
+								ElseIf DatabaseType = Database.EnumConnectionType.Access Then
 									Result &= "#" & CDate(FieldArray(i).FieldValue).Month.ToString.PadLeft(2, "0"c) & "/" & CDate(FieldArray(i).FieldValue).Day.ToString.PadLeft(2, "0"c) & "/" & CStr(CDate(FieldArray(i).FieldValue).Year) & " " & CDate(FieldArray(i).FieldValue).Hour.ToString.PadLeft(2, "0"c) & ":" & CDate(FieldArray(i).FieldValue).Minute.ToString.PadLeft(2, "0"c) & ":" & CDate(FieldArray(i).FieldValue).Second.ToString.PadLeft(2, "0"c) & "#"
 								ElseIf DatabaseType = Database.EnumConnectionType.SQL Then
 									Result &= "'" & CStr(CDate(FieldArray(i).FieldValue).Year) & CDate(FieldArray(i).FieldValue).Month.ToString.PadLeft(2, "0"c) & CDate(FieldArray(i).FieldValue).Day.ToString.PadLeft(2, "0"c) & " " & CDate(FieldArray(i).FieldValue).Hour.ToString.PadLeft(2, "0"c) & ":" & CDate(FieldArray(i).FieldValue).Minute.ToString.PadLeft(2, "0"c) & ":" & CDate(FieldArray(i).FieldValue).Second.ToString.PadLeft(2, "0"c) & "'"
