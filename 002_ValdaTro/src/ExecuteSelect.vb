@@ -145,7 +145,8 @@ Public Class ExecuteSelect
     Public Shared Function GetLastInsertedID_SQLScalar(ByVal TableName As String, Optional ByVal AutoCloseConnection As Boolean = True) As Integer
         Dim cn As SqlClient.SqlConnection = Nothing
         Try
-            Dim sql As String = "SELECT @@Identity FROM " & TableName
+            'Eine neue Verbindung kennt kein @@Identity, daher der letzte Identitätswert der Tabelle
+            Dim sql As String = "SELECT IDENT_CURRENT(@Tabelle)"
             Dim retval As String = ""
             Dim DBParam As DBConnectionParameterData = DBConnectionParameter(0)
             Select Case DBParam.Type
@@ -155,6 +156,7 @@ Public Class ExecuteSelect
                         If DBParam.Password.Length > 0 Then connstring = "Server=" & DBParam.Server & ";database= " & DBParam.Database & " ;User ID =" & DBParam.User & ";Pwd=" & DBParam.Password & ";Application Name=" & My.Application.Info.AssemblyName Else connstring = "Server=" & DBParam.Server & ";database= " & DBParam.Database & " ;User ID =" & DBParam.User & ";Application Name=" & My.Application.Info.AssemblyName
                         cn = New SqlClient.SqlConnection(connstring)
                         Dim cmd As New SqlClient.SqlCommand(sql, cn)
+                        cmd.Parameters.AddWithValue("@Tabelle", TableName)
                         cmd.CommandText = sql
                         If cn.State = ConnectionState.Closed Then cn.Open()
                         retval = cmd.ExecuteScalar
@@ -203,7 +205,7 @@ Public Class Insert
                         ElseIf dc.DataType Is GetType(Integer) Then
                             sql &= (dt.Rows(i)(dc.Caption))
                         ElseIf dc.DataType Is GetType(Double) Then
-                            sql &= (CDbl(dt.Rows(i)(dc.Caption)))
+                            sql &= CDbl(dt.Rows(i)(dc.Caption)).ToString(Globalization.CultureInfo.InvariantCulture)
                         Else
                             sql &= QuoteLiteral(dt.Rows(i)(dc.Caption))
                         End If
@@ -241,7 +243,7 @@ Public Class Insert
                     ElseIf dc.DataType Is GetType(Integer) Then
                         sql &= (dr(dc.Caption))
                     ElseIf dc.DataType Is GetType(Double) Then
-                        sql &= (CDbl(dr(dc.Caption)))
+                        sql &= CDbl(dr(dc.Caption)).ToString(Globalization.CultureInfo.InvariantCulture)
                     Else
                         sql &= QuoteLiteral(dr(dc.Caption))
                     End If
@@ -250,7 +252,7 @@ Public Class Insert
             Next
             sql = sql.Substring(0, sql.Length - 2)
             sql &= ")"
-            Execute.Execute(sql, RetErrStr, 0, True)
+            Execute.Execute(sql, RetErrStr, tmpint, True)
             SqlAffectedRows = tmpint
         Catch ex As Exception
             RetErrStr &= ex.ToString
