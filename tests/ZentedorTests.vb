@@ -33,6 +33,11 @@ Public Class ZentedorTests
         MyZeitmessung.SetEnde = "Ende"
         Dim ergebnis As String = MyZeitmessung.GetErgebnis
         Assert.Matches(" --> .* = \d+[,.]\d{3} s \[Start --> Ende\]$", ergebnis)
+        ' Eine Runde ohne Notiz beim Start
+        MyZeitmessung.SetStart = Nothing
+        Threading.Thread.Sleep(20)
+        MyZeitmessung.SetEnde = "Ende"
+        Assert.Matches(" s \[Ende\]\s*$", MyZeitmessung.GetErgebnis)
     End Sub
 
     <Fact>

@@ -32,7 +32,7 @@ Public Class MyZeitmessung
    Shared WriteOnly Property SetStart As String
       Set(Value As String)
          LapTime.Start.Zeit = Now
-         If Value.Length > 0 Then
+         If Not String.IsNullOrEmpty(Value) Then
             LapTime.Start.Beschreibung = Value
          Else
             LapTime.Start.Beschreibung = Nothing
